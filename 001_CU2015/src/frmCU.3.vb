@@ -1,0 +1,5 @@
+Partial Public Class frmCU
+    Inherits System.Windows.Forms.Form
+
+
+End Class

@@ -1,0 +1,560 @@
+Partial Public Class frmCU
+    Inherits System.Windows.Forms.Form
+
+    'NOTA: la procedura che segue è richiesta da Progettazione Windows Form
+    'Può essere modificata in Progettazione Windows Form.  
+    'Non modificarla mediante l'editor del codice.
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponentPart10()
+
+        txtDC001B19.ValueType = Janus.Windows.GridEX.NumericEditValueType.Int32
+        Me.txtDC001B19.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2007
+        Me.txtDC001A19.DecimalDigits = 0
+        Me.txtDC001A19.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtDC001A19.FormatString = "0"
+        Me.txtDC001A19.Location = New System.Drawing.Point(574, 55)
+        Me.txtDC001A19.Name = "txtDC001A19"
+        Me.txtDC001A19.Size = New System.Drawing.Size(18, 20)
+        Me.txtDC001A19.TabIndex = 8
+        Me.txtDC001A19.Text = "0"
+        Me.txtDC001A19.TextAlignment = Janus.Windows.GridEX.TextAlignment.Far
+        Me.txtDC001A19.Value = 0
+        Me.txtDC001A19.ValueType = Janus.Windows.GridEX.NumericEditValueType.Int32
+        Me.txtDC001A19.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2007
+        Me.txtDC001018.DecimalDigits = 0
+        Me.txtDC001018.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtDC001018.FormatString = "0"
+        Me.txtDC001018.Location = New System.Drawing.Point(534, 55)
+        Me.txtDC001018.Name = "txtDC001018"
+        Me.txtDC001018.Size = New System.Drawing.Size(18, 20)
+        Me.txtDC001018.TabIndex = 7
+        Me.txtDC001018.Text = "0"
+        Me.txtDC001018.TextAlignment = Janus.Windows.GridEX.TextAlignment.Far
+        Me.txtDC001018.Value = 0
+        Me.txtDC001018.ValueType = Janus.Windows.GridEX.NumericEditValueType.Int32
+        Me.txtDC001018.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2007
+        Me.Label249.AutoSize = True
+        Me.Label249.Location = New System.Drawing.Point(319, 39)
+        Me.Label249.Name = "Label249"
+        Me.Label249.Size = New System.Drawing.Size(189, 13)
+        Me.Label249.TabIndex = 4
+        Me.Label249.Text = "17 - Cod. ident. attrib. da SPT del MEF"
+        Me.txtDC001017.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
+        Me.txtDC001017.Location = New System.Drawing.Point(334, 55)
+        Me.txtDC001017.MaxLength = 16
+        Me.txtDC001017.Name = "txtDC001017"
+        Me.txtDC001017.Size = New System.Drawing.Size(160, 20)
+        Me.txtDC001017.TabIndex = 5
+        Me.txtDC001017.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2007
+        Me.Label248.AutoSize = True
+        Me.Label248.Location = New System.Drawing.Point(186, 39)
+        Me.Label248.Name = "Label248"
+        Me.Label248.Size = New System.Drawing.Size(124, 13)
+        Me.Label248.TabIndex = 2
+        Me.Label248.Text = "16 - Progressivo Azienda"
+        Me.txtDC001016.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
+        Me.txtDC001016.Location = New System.Drawing.Point(196, 55)
+        Me.txtDC001016.MaxLength = 16
+        Me.txtDC001016.Name = "txtDC001016"
+        Me.txtDC001016.Size = New System.Drawing.Size(124, 20)
+        Me.txtDC001016.TabIndex = 3
+        Me.txtDC001016.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2007
+        Me.Label247.AutoSize = True
+        Me.Label247.Location = New System.Drawing.Point(6, 39)
+        Me.Label247.Name = "Label247"
+        Me.Label247.Size = New System.Drawing.Size(172, 13)
+        Me.Label247.TabIndex = 0
+        Me.Label247.Text = "15 - Codice fiscale Amministrazione"
+        Me.txtDC001015.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
+        Me.txtDC001015.Location = New System.Drawing.Point(6, 55)
+        Me.txtDC001015.MaxLength = 16
+        Me.txtDC001015.Name = "txtDC001015"
+        Me.txtDC001015.Size = New System.Drawing.Size(160, 20)
+        Me.txtDC001015.TabIndex = 1
+        Me.txtDC001015.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2007
+        Me.txtDC001026.DecimalDigits = 2
+        Me.txtDC001026.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtDC001026.Location = New System.Drawing.Point(500, 96)
+        Me.txtDC001026.Name = "txtDC001026"
+        Me.txtDC001026.Size = New System.Drawing.Size(149, 20)
+        Me.txtDC001026.TabIndex = 21
+        Me.txtDC001026.Text = "0,00"
+        Me.txtDC001026.Value = 0R
+        Me.txtDC001026.ValueType = Janus.Windows.GridEX.NumericEditValueType.Double
+        Me.txtDC001026.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2007
+        Me.Label240.BackColor = System.Drawing.Color.Transparent
+        Me.Label240.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label240.Location = New System.Drawing.Point(497, 78)
+        Me.Label240.Name = "Label240"
+        Me.Label240.Size = New System.Drawing.Size(152, 15)
+        Me.Label240.TabIndex = 20
+        Me.Label240.Text = "26 - Totale contributi TFS"
+        Me.Label240.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.txtDC001025.DecimalDigits = 2
+        Me.txtDC001025.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtDC001025.Location = New System.Drawing.Point(334, 96)
+        Me.txtDC001025.Name = "txtDC001025"
+        Me.txtDC001025.Size = New System.Drawing.Size(160, 20)
+        Me.txtDC001025.TabIndex = 19
+        Me.txtDC001025.Text = "0,00"
+        Me.txtDC001025.Value = 0R
+        Me.txtDC001025.ValueType = Janus.Windows.GridEX.NumericEditValueType.Double
+        Me.txtDC001025.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2007
+        Me.Label241.BackColor = System.Drawing.Color.Transparent
+        Me.Label241.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label241.Location = New System.Drawing.Point(342, 78)
+        Me.Label241.Name = "Label241"
+        Me.Label241.Size = New System.Drawing.Size(152, 15)
+        Me.Label241.TabIndex = 18
+        Me.Label241.Text = "25 - Totale imponibili TFS"
+        Me.Label241.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.txtDC001024.DecimalDigits = 2
+        Me.txtDC001024.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtDC001024.Location = New System.Drawing.Point(171, 96)
+        Me.txtDC001024.Name = "txtDC001024"
+        Me.txtDC001024.Size = New System.Drawing.Size(149, 20)
+        Me.txtDC001024.TabIndex = 17
+        Me.txtDC001024.Text = "0,00"
+        Me.txtDC001024.Value = 0R
+        Me.txtDC001024.ValueType = Janus.Windows.GridEX.NumericEditValueType.Double
+        Me.txtDC001024.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2007
+        Me.Label242.BackColor = System.Drawing.Color.Transparent
+        Me.Label242.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label242.Location = New System.Drawing.Point(168, 78)
+        Me.Label242.Name = "Label242"
+        Me.Label242.Size = New System.Drawing.Size(152, 15)
+        Me.Label242.TabIndex = 16
+        Me.Label242.Text = "24 - Tot. contr.  pensionistici"
+        Me.Label242.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.txtDC001023.DecimalDigits = 2
+        Me.txtDC001023.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtDC001023.Location = New System.Drawing.Point(6, 96)
+        Me.txtDC001023.Name = "txtDC001023"
+        Me.txtDC001023.Size = New System.Drawing.Size(149, 20)
+        Me.txtDC001023.TabIndex = 15
+        Me.txtDC001023.Text = "0,00"
+        Me.txtDC001023.Value = 0R
+        Me.txtDC001023.ValueType = Janus.Windows.GridEX.NumericEditValueType.Double
+        Me.txtDC001023.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2007
+        Me.Label243.BackColor = System.Drawing.Color.Transparent
+        Me.Label243.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label243.Location = New System.Drawing.Point(3, 78)
+        Me.Label243.Name = "Label243"
+        Me.Label243.Size = New System.Drawing.Size(152, 15)
+        Me.Label243.TabIndex = 14
+        Me.Label243.Text = "23 - Tot. imp. pensionistico"
+        Me.Label243.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.chkDC001034_12.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkDC001034_12.Location = New System.Drawing.Point(794, 192)
+        Me.chkDC001034_12.Name = "chkDC001034_12"
+        Me.chkDC001034_12.Size = New System.Drawing.Size(34, 20)
+        Me.chkDC001034_12.TabIndex = 49
+        Me.chkDC001034_12.Text = "D"
+        Me.chkDC001034_12.VisualStyle = Janus.Windows.UI.VisualStyle.Office2007
+        Me.chkDC001034_11.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkDC001034_11.Location = New System.Drawing.Point(754, 192)
+        Me.chkDC001034_11.Name = "chkDC001034_11"
+        Me.chkDC001034_11.Size = New System.Drawing.Size(34, 20)
+        Me.chkDC001034_11.TabIndex = 48
+        Me.chkDC001034_11.Text = "N"
+        Me.chkDC001034_11.VisualStyle = Janus.Windows.UI.VisualStyle.Office2007
+        Me.chkDC001034_10.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkDC001034_10.Location = New System.Drawing.Point(714, 192)
+        Me.chkDC001034_10.Name = "chkDC001034_10"
+        Me.chkDC001034_10.Size = New System.Drawing.Size(34, 20)
+        Me.chkDC001034_10.TabIndex = 47
+        Me.chkDC001034_10.Text = "O"
+        Me.chkDC001034_10.VisualStyle = Janus.Windows.UI.VisualStyle.Office2007
+        Me.chkDC001034_9.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkDC001034_9.Location = New System.Drawing.Point(678, 192)
+        Me.chkDC001034_9.Name = "chkDC001034_9"
+        Me.chkDC001034_9.Size = New System.Drawing.Size(34, 20)
+        Me.chkDC001034_9.TabIndex = 46
+        Me.chkDC001034_9.Text = "S"
+        Me.chkDC001034_9.VisualStyle = Janus.Windows.UI.VisualStyle.Office2007
+        Me.chkDC001034_8.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkDC001034_8.Location = New System.Drawing.Point(638, 192)
+        Me.chkDC001034_8.Name = "chkDC001034_8"
+        Me.chkDC001034_8.Size = New System.Drawing.Size(34, 20)
+        Me.chkDC001034_8.TabIndex = 45
+        Me.chkDC001034_8.Text = "A"
+        Me.chkDC001034_8.VisualStyle = Janus.Windows.UI.VisualStyle.Office2007
+        Me.chkDC001034_7.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkDC001034_7.Location = New System.Drawing.Point(598, 192)
+        Me.chkDC001034_7.Name = "chkDC001034_7"
+        Me.chkDC001034_7.Size = New System.Drawing.Size(34, 20)
+        Me.chkDC001034_7.TabIndex = 44
+        Me.chkDC001034_7.Text = "L"
+        Me.chkDC001034_7.VisualStyle = Janus.Windows.UI.VisualStyle.Office2007
+        Me.chkDC001034_6.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkDC001034_6.Location = New System.Drawing.Point(558, 192)
+        Me.chkDC001034_6.Name = "chkDC001034_6"
+        Me.chkDC001034_6.Size = New System.Drawing.Size(34, 20)
+        Me.chkDC001034_6.TabIndex = 43
+        Me.chkDC001034_6.Text = "G"
+        Me.chkDC001034_6.VisualStyle = Janus.Windows.UI.VisualStyle.Office2007
+        Me.chkDC001034_5.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkDC001034_5.Location = New System.Drawing.Point(518, 192)
+        Me.chkDC001034_5.Name = "chkDC001034_5"
+        Me.chkDC001034_5.Size = New System.Drawing.Size(34, 20)
+        Me.chkDC001034_5.TabIndex = 42
+        Me.chkDC001034_5.Text = "M"
+        Me.chkDC001034_5.VisualStyle = Janus.Windows.UI.VisualStyle.Office2007
+        Me.chkDC001034_4.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkDC001034_4.Location = New System.Drawing.Point(478, 192)
+        Me.chkDC001034_4.Name = "chkDC001034_4"
+        Me.chkDC001034_4.Size = New System.Drawing.Size(34, 20)
+        Me.chkDC001034_4.TabIndex = 41
+        Me.chkDC001034_4.Text = "A"
+        Me.chkDC001034_4.VisualStyle = Janus.Windows.UI.VisualStyle.Office2007
+        Me.chkDC001034_3.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkDC001034_3.Location = New System.Drawing.Point(438, 192)
+        Me.chkDC001034_3.Name = "chkDC001034_3"
+        Me.chkDC001034_3.Size = New System.Drawing.Size(34, 20)
+        Me.chkDC001034_3.TabIndex = 40
+        Me.chkDC001034_3.Text = "M"
+        Me.chkDC001034_3.VisualStyle = Janus.Windows.UI.VisualStyle.Office2007
+        Me.chkDC001034_2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkDC001034_2.Location = New System.Drawing.Point(398, 192)
+        Me.chkDC001034_2.Name = "chkDC001034_2"
+        Me.chkDC001034_2.Size = New System.Drawing.Size(34, 20)
+        Me.chkDC001034_2.TabIndex = 39
+        Me.chkDC001034_2.Text = "F"
+        Me.chkDC001034_2.VisualStyle = Janus.Windows.UI.VisualStyle.Office2007
+        Me.chkDC001034_1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkDC001034_1.Location = New System.Drawing.Point(358, 192)
+        Me.chkDC001034_1.Name = "chkDC001034_1"
+        Me.chkDC001034_1.Size = New System.Drawing.Size(34, 20)
+        Me.chkDC001034_1.TabIndex = 38
+        Me.chkDC001034_1.Text = "G"
+        Me.chkDC001034_1.VisualStyle = Janus.Windows.UI.VisualStyle.Office2007
+        Me.Label244.BackColor = System.Drawing.Color.Transparent
+        Me.Label244.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label244.Location = New System.Drawing.Point(283, 173)
+        Me.Label244.Name = "Label244"
+        Me.Label244.Size = New System.Drawing.Size(51, 16)
+        Me.Label244.TabIndex = 35
+        Me.Label244.Text = "33 - Tutti"
+        Me.Label244.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.Label245.BackColor = System.Drawing.Color.Transparent
+        Me.Label245.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label245.Location = New System.Drawing.Point(520, 173)
+        Me.Label245.Name = "Label245"
+        Me.Label245.Size = New System.Drawing.Size(152, 16)
+        Me.Label245.TabIndex = 37
+        Me.Label245.Text = "34 - Tutti con l’esclusione di"
+        Me.Label245.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.chkDC001033.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkDC001033.Location = New System.Drawing.Point(300, 192)
+        Me.chkDC001033.Name = "chkDC001033"
+        Me.chkDC001033.Size = New System.Drawing.Size(20, 20)
+        Me.chkDC001033.TabIndex = 36
+        Me.chkDC001033.VisualStyle = Janus.Windows.UI.VisualStyle.Office2007
+        Me.Label246.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Underline, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label246.Location = New System.Drawing.Point(283, 160)
+        Me.Label246.Name = "Label246"
+        Me.Label246.Size = New System.Drawing.Size(545, 13)
+        Me.Label246.TabIndex = 34
+        Me.Label246.Text = "                                        MESI PER I QUALI È STATA PRESENTATA LA DENUNCIA" &
+    " Uniemens                                        "
+        Me.Label246.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.UiGroupBox36.BackColor = System.Drawing.Color.Transparent
+        Me.UiGroupBox36.Controls.Add(Me.txtDC001012)
+        Me.UiGroupBox36.Controls.Add(Me.Label239)
+        Me.UiGroupBox36.Controls.Add(Me.txtDC001011)
+        Me.UiGroupBox36.Controls.Add(Me.Label230)
+        Me.UiGroupBox36.Controls.Add(Me.txtDC001010)
+        Me.UiGroupBox36.Controls.Add(Me.Label234)
+        Me.UiGroupBox36.Controls.Add(Me.txtDC001009)
+        Me.UiGroupBox36.Controls.Add(Me.Label238)
+        Me.UiGroupBox36.Controls.Add(Me.chkDC001014_12)
+        Me.UiGroupBox36.Controls.Add(Me.chkDC001014_11)
+        Me.UiGroupBox36.Controls.Add(Me.chkDC001014_10)
+        Me.UiGroupBox36.Controls.Add(Me.chkDC001014_9)
+        Me.UiGroupBox36.Controls.Add(Me.chkDC001014_8)
+        Me.UiGroupBox36.Controls.Add(Me.chkDC001014_7)
+        Me.UiGroupBox36.Controls.Add(Me.chkDC001014_6)
+        Me.UiGroupBox36.Controls.Add(Me.chkDC001014_5)
+        Me.UiGroupBox36.Controls.Add(Me.chkDC001014_4)
+        Me.UiGroupBox36.Controls.Add(Me.chkDC001014_3)
+        Me.UiGroupBox36.Controls.Add(Me.chkDC001014_2)
+        Me.UiGroupBox36.Controls.Add(Me.chkDC001014_1)
+        Me.UiGroupBox36.Controls.Add(Me.Label227)
+        Me.UiGroupBox36.Controls.Add(Me.Label228)
+        Me.UiGroupBox36.Controls.Add(Me.chkDC001013)
+        Me.UiGroupBox36.Controls.Add(Me.Label229)
+        Me.UiGroupBox36.Location = New System.Drawing.Point(9, 101)
+        Me.UiGroupBox36.Name = "UiGroupBox36"
+        Me.UiGroupBox36.Size = New System.Drawing.Size(831, 127)
+        Me.UiGroupBox36.TabIndex = 1
+        Me.UiGroupBox36.Text = "SEZIONE 2 COLLAB. COORDINATE E CONTINUATIVE"
+        Me.UiGroupBox36.VisualStyle = Janus.Windows.UI.Dock.PanelVisualStyle.Office2007
+        Me.txtDC001012.DecimalDigits = 2
+        Me.txtDC001012.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtDC001012.Location = New System.Drawing.Point(474, 46)
+        Me.txtDC001012.Name = "txtDC001012"
+        Me.txtDC001012.Size = New System.Drawing.Size(149, 20)
+        Me.txtDC001012.TabIndex = 7
+        Me.txtDC001012.Text = "0,00"
+        Me.txtDC001012.Value = 0R
+        Me.txtDC001012.ValueType = Janus.Windows.GridEX.NumericEditValueType.Double
+        Me.txtDC001012.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2007
+        Me.Label239.BackColor = System.Drawing.Color.Transparent
+        Me.Label239.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label239.Location = New System.Drawing.Point(471, 16)
+        Me.Label239.Name = "Label239"
+        Me.Label239.Size = New System.Drawing.Size(152, 27)
+        Me.Label239.TabIndex = 6
+        Me.Label239.Text = "12 - Contributi versati"
+        Me.Label239.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.txtDC001011.DecimalDigits = 2
+        Me.txtDC001011.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtDC001011.Location = New System.Drawing.Point(319, 46)
+        Me.txtDC001011.Name = "txtDC001011"
+        Me.txtDC001011.Size = New System.Drawing.Size(149, 20)
+        Me.txtDC001011.TabIndex = 5
+        Me.txtDC001011.Text = "0,00"
+        Me.txtDC001011.Value = 0R
+        Me.txtDC001011.ValueType = Janus.Windows.GridEX.NumericEditValueType.Double
+        Me.txtDC001011.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2007
+        Me.Label230.BackColor = System.Drawing.Color.Transparent
+        Me.Label230.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label230.Location = New System.Drawing.Point(316, 16)
+        Me.Label230.Name = "Label230"
+        Me.Label230.Size = New System.Drawing.Size(152, 27)
+        Me.Label230.TabIndex = 4
+        Me.Label230.Text = "11 - Contributi a carico del collaboratore trattenuti"
+        Me.Label230.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.txtDC001010.DecimalDigits = 2
+        Me.txtDC001010.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtDC001010.Location = New System.Drawing.Point(164, 46)
+        Me.txtDC001010.Name = "txtDC001010"
+        Me.txtDC001010.Size = New System.Drawing.Size(149, 20)
+        Me.txtDC001010.TabIndex = 3
+        Me.txtDC001010.Text = "0,00"
+        Me.txtDC001010.Value = 0R
+        Me.txtDC001010.ValueType = Janus.Windows.GridEX.NumericEditValueType.Double
+        Me.txtDC001010.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2007
+        Me.Label234.BackColor = System.Drawing.Color.Transparent
+        Me.Label234.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label234.Location = New System.Drawing.Point(161, 16)
+        Me.Label234.Name = "Label234"
+        Me.Label234.Size = New System.Drawing.Size(152, 27)
+        Me.Label234.TabIndex = 2
+        Me.Label234.Text = "10 - Contributi dovuti"
+        Me.Label234.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.txtDC001009.DecimalDigits = 2
+        Me.txtDC001009.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtDC001009.Location = New System.Drawing.Point(9, 46)
+        Me.txtDC001009.Name = "txtDC001009"
+        Me.txtDC001009.Size = New System.Drawing.Size(149, 20)
+        Me.txtDC001009.TabIndex = 1
+        Me.txtDC001009.Text = "0,00"
+        Me.txtDC001009.Value = 0R
+        Me.txtDC001009.ValueType = Janus.Windows.GridEX.NumericEditValueType.Double
+        Me.txtDC001009.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2007
+        Me.Label238.BackColor = System.Drawing.Color.Transparent
+        Me.Label238.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label238.Location = New System.Drawing.Point(6, 16)
+        Me.Label238.Name = "Label238"
+        Me.Label238.Size = New System.Drawing.Size(152, 27)
+        Me.Label238.TabIndex = 0
+        Me.Label238.Text = "9 - Compensi corrisposti al collaboratore"
+        Me.Label238.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.chkDC001014_12.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkDC001014_12.Location = New System.Drawing.Point(791, 101)
+        Me.chkDC001014_12.Name = "chkDC001014_12"
+        Me.chkDC001014_12.Size = New System.Drawing.Size(34, 20)
+        Me.chkDC001014_12.TabIndex = 23
+        Me.chkDC001014_12.Text = "D"
+        Me.chkDC001014_12.VisualStyle = Janus.Windows.UI.VisualStyle.Office2007
+        Me.chkDC001014_11.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkDC001014_11.Location = New System.Drawing.Point(751, 101)
+        Me.chkDC001014_11.Name = "chkDC001014_11"
+        Me.chkDC001014_11.Size = New System.Drawing.Size(34, 20)
+        Me.chkDC001014_11.TabIndex = 22
+        Me.chkDC001014_11.Text = "N"
+        Me.chkDC001014_11.VisualStyle = Janus.Windows.UI.VisualStyle.Office2007
+        Me.chkDC001014_10.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkDC001014_10.Location = New System.Drawing.Point(711, 101)
+        Me.chkDC001014_10.Name = "chkDC001014_10"
+        Me.chkDC001014_10.Size = New System.Drawing.Size(34, 20)
+        Me.chkDC001014_10.TabIndex = 21
+        Me.chkDC001014_10.Text = "O"
+        Me.chkDC001014_10.VisualStyle = Janus.Windows.UI.VisualStyle.Office2007
+        Me.chkDC001014_9.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkDC001014_9.Location = New System.Drawing.Point(675, 101)
+        Me.chkDC001014_9.Name = "chkDC001014_9"
+        Me.chkDC001014_9.Size = New System.Drawing.Size(34, 20)
+        Me.chkDC001014_9.TabIndex = 20
+        Me.chkDC001014_9.Text = "S"
+        Me.chkDC001014_9.VisualStyle = Janus.Windows.UI.VisualStyle.Office2007
+        Me.chkDC001014_8.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkDC001014_8.Location = New System.Drawing.Point(635, 101)
+        Me.chkDC001014_8.Name = "chkDC001014_8"
+        Me.chkDC001014_8.Size = New System.Drawing.Size(34, 20)
+        Me.chkDC001014_8.TabIndex = 19
+        Me.chkDC001014_8.Text = "A"
+        Me.chkDC001014_8.VisualStyle = Janus.Windows.UI.VisualStyle.Office2007
+        Me.chkDC001014_7.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkDC001014_7.Location = New System.Drawing.Point(595, 101)
+        Me.chkDC001014_7.Name = "chkDC001014_7"
+        Me.chkDC001014_7.Size = New System.Drawing.Size(34, 20)
+        Me.chkDC001014_7.TabIndex = 18
+        Me.chkDC001014_7.Text = "L"
+        Me.chkDC001014_7.VisualStyle = Janus.Windows.UI.VisualStyle.Office2007
+        Me.chkDC001014_6.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkDC001014_6.Location = New System.Drawing.Point(555, 101)
+        Me.chkDC001014_6.Name = "chkDC001014_6"
+        Me.chkDC001014_6.Size = New System.Drawing.Size(34, 20)
+        Me.chkDC001014_6.TabIndex = 17
+        Me.chkDC001014_6.Text = "G"
+        Me.chkDC001014_6.VisualStyle = Janus.Windows.UI.VisualStyle.Office2007
+        Me.chkDC001014_5.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkDC001014_5.Location = New System.Drawing.Point(515, 101)
+        Me.chkDC001014_5.Name = "chkDC001014_5"
+        Me.chkDC001014_5.Size = New System.Drawing.Size(34, 20)
+        Me.chkDC001014_5.TabIndex = 16
+        Me.chkDC001014_5.Text = "M"
+        Me.chkDC001014_5.VisualStyle = Janus.Windows.UI.VisualStyle.Office2007
+        Me.chkDC001014_4.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkDC001014_4.Location = New System.Drawing.Point(475, 101)
+        Me.chkDC001014_4.Name = "chkDC001014_4"
+        Me.chkDC001014_4.Size = New System.Drawing.Size(34, 20)
+        Me.chkDC001014_4.TabIndex = 15
+        Me.chkDC001014_4.Text = "A"
+        Me.chkDC001014_4.VisualStyle = Janus.Windows.UI.VisualStyle.Office2007
+        Me.chkDC001014_3.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkDC001014_3.Location = New System.Drawing.Point(435, 101)
+        Me.chkDC001014_3.Name = "chkDC001014_3"
+        Me.chkDC001014_3.Size = New System.Drawing.Size(34, 20)
+        Me.chkDC001014_3.TabIndex = 14
+        Me.chkDC001014_3.Text = "M"
+        Me.chkDC001014_3.VisualStyle = Janus.Windows.UI.VisualStyle.Office2007
+        Me.chkDC001014_2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkDC001014_2.Location = New System.Drawing.Point(395, 101)
+        Me.chkDC001014_2.Name = "chkDC001014_2"
+        Me.chkDC001014_2.Size = New System.Drawing.Size(34, 20)
+        Me.chkDC001014_2.TabIndex = 13
+        Me.chkDC001014_2.Text = "F"
+        Me.chkDC001014_2.VisualStyle = Janus.Windows.UI.VisualStyle.Office2007
+        Me.chkDC001014_1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkDC001014_1.Location = New System.Drawing.Point(355, 101)
+        Me.chkDC001014_1.Name = "chkDC001014_1"
+        Me.chkDC001014_1.Size = New System.Drawing.Size(34, 20)
+        Me.chkDC001014_1.TabIndex = 12
+        Me.chkDC001014_1.Text = "G"
+        Me.chkDC001014_1.VisualStyle = Janus.Windows.UI.VisualStyle.Office2007
+        Me.Label227.BackColor = System.Drawing.Color.Transparent
+        Me.Label227.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label227.Location = New System.Drawing.Point(280, 82)
+        Me.Label227.Name = "Label227"
+        Me.Label227.Size = New System.Drawing.Size(51, 16)
+        Me.Label227.TabIndex = 9
+        Me.Label227.Text = "13 - Tutti"
+        Me.Label227.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.Label228.BackColor = System.Drawing.Color.Transparent
+        Me.Label228.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label228.Location = New System.Drawing.Point(517, 82)
+        Me.Label228.Name = "Label228"
+        Me.Label228.Size = New System.Drawing.Size(152, 16)
+        Me.Label228.TabIndex = 11
+        Me.Label228.Text = "14 - Tutti con l’esclusione di"
+        Me.Label228.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.chkDC001013.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkDC001013.Location = New System.Drawing.Point(297, 101)
+        Me.chkDC001013.Name = "chkDC001013"
+        Me.chkDC001013.Size = New System.Drawing.Size(20, 20)
+        Me.chkDC001013.TabIndex = 10
+        Me.chkDC001013.VisualStyle = Janus.Windows.UI.VisualStyle.Office2007
+        Me.Label229.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Underline, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label229.Location = New System.Drawing.Point(280, 69)
+        Me.Label229.Name = "Label229"
+        Me.Label229.Size = New System.Drawing.Size(545, 13)
+        Me.Label229.TabIndex = 8
+        Me.Label229.Text = "                                        MESI PER I QUALI È STATA PRESENTATA LA DENUNCIA" &
+    " Uniemens                                        "
+        Me.Label229.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.UiGroupBox35.BackColor = System.Drawing.Color.Transparent
+        Me.UiGroupBox35.Controls.Add(Me.chkDC001008_12)
+        Me.UiGroupBox35.Controls.Add(Me.chkDC001008_11)
+        Me.UiGroupBox35.Controls.Add(Me.chkDC001008_10)
+        Me.UiGroupBox35.Controls.Add(Me.chkDC001008_9)
+        Me.UiGroupBox35.Controls.Add(Me.chkDC001008_8)
+        Me.UiGroupBox35.Controls.Add(Me.chkDC001008_7)
+        Me.UiGroupBox35.Controls.Add(Me.chkDC001008_6)
+        Me.UiGroupBox35.Controls.Add(Me.chkDC001008_5)
+        Me.UiGroupBox35.Controls.Add(Me.chkDC001008_4)
+        Me.UiGroupBox35.Controls.Add(Me.chkDC001008_3)
+        Me.UiGroupBox35.Controls.Add(Me.chkDC001008_2)
+        Me.UiGroupBox35.Controls.Add(Me.chkDC001008_1)
+        Me.UiGroupBox35.Controls.Add(Me.Label226)
+        Me.UiGroupBox35.Controls.Add(Me.Label225)
+        Me.UiGroupBox35.Controls.Add(Me.chkDC001007)
+        Me.UiGroupBox35.Controls.Add(Me.Label224)
+        Me.UiGroupBox35.Location = New System.Drawing.Point(9, 19)
+        Me.UiGroupBox35.Name = "UiGroupBox35"
+        Me.UiGroupBox35.Size = New System.Drawing.Size(831, 76)
+        Me.UiGroupBox35.TabIndex = 0
+        Me.UiGroupBox35.Text = "SEZIONE 1 LAVORATORI SUBORDINATI"
+        Me.UiGroupBox35.VisualStyle = Janus.Windows.UI.Dock.PanelVisualStyle.Office2007
+        Me.chkDC001008_12.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkDC001008_12.Location = New System.Drawing.Point(791, 48)
+        Me.chkDC001008_12.Name = "chkDC001008_12"
+        Me.chkDC001008_12.Size = New System.Drawing.Size(34, 20)
+        Me.chkDC001008_12.TabIndex = 15
+        Me.chkDC001008_12.Text = "D"
+        Me.chkDC001008_12.VisualStyle = Janus.Windows.UI.VisualStyle.Office2007
+        Me.chkDC001008_11.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkDC001008_11.Location = New System.Drawing.Point(751, 48)
+        Me.chkDC001008_11.Name = "chkDC001008_11"
+        Me.chkDC001008_11.Size = New System.Drawing.Size(34, 20)
+        Me.chkDC001008_11.TabIndex = 14
+        Me.chkDC001008_11.Text = "N"
+        Me.chkDC001008_11.VisualStyle = Janus.Windows.UI.VisualStyle.Office2007
+        Me.chkDC001008_10.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkDC001008_10.Location = New System.Drawing.Point(711, 48)
+        Me.chkDC001008_10.Name = "chkDC001008_10"
+        Me.chkDC001008_10.Size = New System.Drawing.Size(34, 20)
+        Me.chkDC001008_10.TabIndex = 13
+        Me.chkDC001008_10.Text = "O"
+        Me.chkDC001008_10.VisualStyle = Janus.Windows.UI.VisualStyle.Office2007
+        Me.chkDC001008_9.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkDC001008_9.Location = New System.Drawing.Point(675, 48)
+        Me.chkDC001008_9.Name = "chkDC001008_9"
+        Me.chkDC001008_9.Size = New System.Drawing.Size(34, 20)
+        Me.chkDC001008_9.TabIndex = 12
+        Me.chkDC001008_9.Text = "S"
+        Me.chkDC001008_9.VisualStyle = Janus.Windows.UI.VisualStyle.Office2007
+        Me.chkDC001008_8.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkDC001008_8.Location = New System.Drawing.Point(635, 48)
+        Me.chkDC001008_8.Name = "chkDC001008_8"
+        Me.chkDC001008_8.Size = New System.Drawing.Size(34, 20)
+        Me.chkDC001008_8.TabIndex = 11
+        Me.chkDC001008_8.Text = "A"
+        Me.chkDC001008_8.VisualStyle = Janus.Windows.UI.VisualStyle.Office2007
+        Me.chkDC001008_7.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkDC001008_7.Location = New System.Drawing.Point(595, 48)
+        Me.chkDC001008_7.Name = "chkDC001008_7"
+        Me.chkDC001008_7.Size = New System.Drawing.Size(34, 20)
+        Me.chkDC001008_7.TabIndex = 10
+        Me.chkDC001008_7.Text = "L"
+        Me.chkDC001008_7.VisualStyle = Janus.Windows.UI.VisualStyle.Office2007
+        Me.chkDC001008_6.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkDC001008_6.Location = New System.Drawing.Point(555, 48)
+        Me.chkDC001008_6.Name = "chkDC001008_6"
+        Me.chkDC001008_6.Size = New System.Drawing.Size(34, 20)
+        Me.chkDC001008_6.TabIndex = 9
+        Me.chkDC001008_6.Text = "G"
+        Me.chkDC001008_6.VisualStyle = Janus.Windows.UI.VisualStyle.Office2007
+        Me.chkDC001008_5.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.chkDC001008_5.Location = New System.Drawing.Point(515, 48)
+        Me.chkDC001008_5.Name = "chkDC001008_5"
+        Me.chkDC001008_5.Size = New System.Drawing.Size(34, 20)
+        Me.chkDC001008_5.TabIndex = 8
+        Me.chkDC001008_5.Text = "M"
+        Me.chkDC001008_5.VisualStyle = Janus.Windows.UI.VisualStyle.Office2007
+    End Sub
+
+End Class
