@@ -275,9 +275,13 @@ namespace SKeyLicenzaCU2015
             else
             {
                 ManagementObjectSearcher mSico = new ManagementObjectSearcher("Select * From Win32_Processor");
-                ManagementObjectCollection moc = mSico.Get();
-                foreach (ManagementObject mo in moc)
-                    mCodiceMacchina = Conversions.ToString(mo["ProcessorID"]);
+                try
+                {
+                    ManagementObjectCollection moc = mSico.Get();
+                    foreach (ManagementObject mo in moc)
+                        mCodiceMacchina = Conversions.ToString(mo["ProcessorID"]);
+                }
+                catch (NotImplementedException) { } // senza WMI (Mono) l'id resta vuoto
                 mSico = null;
                 if (Strings.Len(Strings.Trim(mCodiceMacchina)) == 0)
                 {
