@@ -24,15 +24,16 @@ Partial Public Class frmCU
 
     ''' <summary>
     ''' Copies the form-level stored values into the controls of section H (the AU fields) and
-    ''' section G (the DB and DC fields). Each section is copied only while its checkbox is ticked.
-    ''' Neither branch clears controls, so a disabled section keeps whatever its controls already
+    ''' section G (the DB and DC fields). Each section is copied only when its flag asks for it (the
+    ''' section just loaded) and its checkbox is ticked, as SvuotaCampiGH clears them.
+    ''' Neither branch clears controls, so a section left out keeps whatever its controls already
     ''' showed. Run this after the stored fields are loaded; otherwise the controls show stale
     ''' values.
     ''' </summary>
-    Private sub RiempiCampiGH()
+    Private sub RiempiCampiGH(G As Boolean, H As Boolean)
 
         ' When section H is off, none of its controls are touched, not even reset.
-        If chkQuadroH.Checked = True Then
+        If H And chkQuadroH.Checked = True Then
 
             cmbAU001001.SelectedValue = AU001001
             txtAU001002.Text = AU001002
@@ -61,7 +62,7 @@ Partial Public Class frmCU
         End If
 
         ' When section G is off, its controls and the notes box keep their previous contents.
-        If chkQuadroG.Checked = True Then
+        If G And chkQuadroG.Checked = True Then
 
             txtDB001001.Value = DB001001
             cmbDB001002.SelectedValue = DB001002

@@ -366,7 +366,7 @@ Partial Public Class frmCU
         ' Only the G pair of arguments is set here: True and the selected module number. The H
         ' pair goes in as False and 0, the reverse of the H handler below.
         RiempiDatiHG(ProgressivoCU, False, 0, True, udNModuliG.Value)
-        RiempiCampiGH()
+        RiempiCampiGH(True, False)
     End Sub
 
     ''' <summary>
@@ -376,7 +376,7 @@ Partial Public Class frmCU
         SvuotaCampiGH(False, True)
         ' Here the H pair carries True and the module number, and the G pair is False and 0.
         RiempiDatiHG(ProgressivoCU, True, udNModuliH.Value, False, 0)
-        RiempiCampiGH()
+        RiempiCampiGH(False, True)
     End Sub
     ''' <summary>
     ''' CheckedChanged also fires on the button being unchecked, so the Else branch runs when the

@@ -141,7 +141,7 @@ Partial Public Class frmInvioTelematico
         If Trim(DData) <> "" Then
             If IsDate(DData) Then
                 FormattaDataFile =
-                CStr(Year(CDate(DData))) & Format(Month(CDate(DData)), "00") & Format(Day(CDate(DData)), "00")
+                CStr(Year(CDate(DData))) & Format(Month(CDate(DData)), "00") & Format(Microsoft.VisualBasic.DateAndTime.Day(CDate(DData)), "00")
             Else
                 FormattaDataFile = "00000000"
             End If
