@@ -35,7 +35,6 @@ Namespace Global.RegistrazioneCU2015
                 Lic.SalvaLicenza()
             End If
             PresenzaLicenza = Lic.VerificaNumeroLicenza()
-            If Not PresenzaLicenza Then MsgBox("Attivazione non riuscita: codice non accettato o servizio non raggiungibile.", MsgBoxStyle.Critical, "Attivazione CU2015")
             FinitoAttivazione = True
         End Sub
     End Class
