@@ -47,6 +47,9 @@ Partial Public Class frmCU
             N("PROTOCOLLO_SOST_ANN") = Dato(29)
             N("PROTOCOLLO") = Dato(30)
             N.EndEdit()
+            ' With Modifica set, OK goes to AggiungiRiga's edit branch, which works on the grid's
+            ' current row: the new row, added last, becomes current.
+            frmModello.rptcD.Row = frmModello.rptcD.RowCount - 1
             Modifica = True
         End If
         ' Runs only after ProgressivoCU is known to be nonzero, so the new page rows always carry
@@ -151,6 +154,9 @@ Errori:
             N("PROTOCOLLO_SOST_ANN") = Dato(29)
             N("PROTOCOLLO") = Dato(30)
             N.EndEdit()
+            ' With Modifica set, OK goes to AggiungiRiga's edit branch, which works on the grid's
+            ' current row: the new row, added last, becomes current.
+            frmModello.rptcD.Row = frmModello.rptcD.RowCount - 1
             Modifica = True
 
         End If
