@@ -212,7 +212,7 @@ Partial Public Class frmModello
 
                             If RigheSelezionate Then
 
-                                If Me.FolderBrowserDialogCartellaSingoliFile.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                                If Me.FolderBrowserDialogCartellaSingoliFile.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
                                     Dim SelectedFolder As String
 
                                     Dim NomeFileDaArchiviare As String
