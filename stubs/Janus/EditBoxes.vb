@@ -154,7 +154,7 @@ Namespace Janus.Windows.GridEX.EditControls
         ' Una casella in cui non è scritta nessuna cifra vale "" (non i soli separatori della maschera).
         Public Overrides Property Text() As String
             Get
-                If MaskedTextProvider IsNot Nothing AndAlso MaskedTextProvider.AssignedEditPositionCount = 0 Then Return ""
+                If Mask <> "" AndAlso MaskedTextProvider.AssignedEditPositionCount = 0 Then Return ""
                 Return MyBase.Text
             End Get
             Set(ByVal value As String)

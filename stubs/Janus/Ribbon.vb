@@ -81,6 +81,7 @@ Namespace Janus.Windows.Ribbon
             Set(ByVal value As Control)
                 mControllo = value
                 mContenitore.Controls.Clear()
+                mOspite.Height = value.Height
                 value.Dock = DockStyle.Fill
                 mContenitore.Controls.Add(value)
             End Set
