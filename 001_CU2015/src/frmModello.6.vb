@@ -5,8 +5,8 @@ Partial Public Class frmModello
 	Inherits System.Windows.Forms.Form
 
 	''' <summary>
-	''' Every command follows Righe_1V_2F alone. The Integer is turned into Boolean, so zero
-	''' disables a command and any other value enables it.
+	''' Every command follows Righe_1V_2F alone. The Integer is taken as an InheritableBoolean, so 1
+	''' enables a command and 2 disables it.
 	''' </summary>
 	Private Sub AbilitaControlli(ByVal Frontespizio_1V_2F As Integer, ByVal Righe_1V_2F As Integer)
         uiCommandManagerStandard.Commands("cmdInserisci").Enabled = Righe_1V_2F
