@@ -1,3 +1,6 @@
+' The tests (tests/CU2015.Tests) reach the program's modules and forms' controls.
+<Assembly: System.Runtime.CompilerServices.InternalsVisibleTo("CU2015.Tests")>
+
 Module basAvvio
     ''' <summary>
     ''' Opens Base on the database file named by the CartellaDtb setting (CU2015.mdb beside the
