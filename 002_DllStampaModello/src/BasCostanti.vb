@@ -20,12 +20,16 @@ Public Module BasCostanti
 
     ''' <summary>
     ''' The number with Decimali decimals, right-aligned in Lunghezza characters (the font is
-    ''' monospaced): "1234,5" with 13 and 2 gives "     1.234,50". An empty value gives "", and a
+    ''' monospaced): "1234,5" with 13 and 2 gives "     1.234,50". An empty or zero amount leaves the
+    ''' box empty (the callers blank "0" themselves only for the values they print as they are); a
     ''' value that is not a number (the "X" of Prova) is only aligned.
     ''' </summary>
     Public Function FormattaADestra(ByVal Valore As String, ByVal Lunghezza As Integer, ByVal Decimali As Integer) As String
         If Len(Valore) = 0 Then Return ""
-        If IsNumeric(Valore) Then Valore = FormatNumber(CDec(Valore), Decimali)
+        If IsNumeric(Valore) Then
+            If CDec(Valore) = 0 Then Return ""
+            Valore = FormatNumber(CDec(Valore), Decimali)
+        End If
         Return Valore.PadLeft(Lunghezza)
     End Function
 
