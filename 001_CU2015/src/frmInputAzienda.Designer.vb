@@ -187,7 +187,7 @@ Partial Class frmInputAzienda
         Me.txtCF.Location = New System.Drawing.Point(125, 20)
         Me.txtCF.MaxLength = 16
         Me.txtCF.Name = "txtCF"
-        Me.txtCF.Size = New System.Drawing.Size(230, 20)
+        Me.txtCF.Size = New System.Drawing.Size(220, 20)
         Me.txtCF.TabIndex = 2
         Me.txtCF.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2007
         '
@@ -206,7 +206,7 @@ Partial Class frmInputAzienda
         Me.txtCOGNOME.Location = New System.Drawing.Point(125, 72)
         Me.txtCOGNOME.MaxLength = 60
         Me.txtCOGNOME.Name = "txtCOGNOME"
-        Me.txtCOGNOME.Size = New System.Drawing.Size(230, 20)
+        Me.txtCOGNOME.Size = New System.Drawing.Size(220, 20)
         Me.txtCOGNOME.TabIndex = 4
         Me.txtCOGNOME.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2007
         '
@@ -225,7 +225,7 @@ Partial Class frmInputAzienda
         Me.txtNOME.Location = New System.Drawing.Point(485, 72)
         Me.txtNOME.MaxLength = 60
         Me.txtNOME.Name = "txtNOME"
-        Me.txtNOME.Size = New System.Drawing.Size(230, 20)
+        Me.txtNOME.Size = New System.Drawing.Size(220, 20)
         Me.txtNOME.TabIndex = 6
         Me.txtNOME.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2007
         '
@@ -244,7 +244,7 @@ Partial Class frmInputAzienda
         Me.txtRS.Location = New System.Drawing.Point(125, 98)
         Me.txtRS.MaxLength = 255
         Me.txtRS.Name = "txtRS"
-        Me.txtRS.Size = New System.Drawing.Size(230, 20)
+        Me.txtRS.Size = New System.Drawing.Size(220, 20)
         Me.txtRS.TabIndex = 8
         Me.txtRS.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2007
         '
@@ -263,7 +263,7 @@ Partial Class frmInputAzienda
         Me.txtCOMUNE.Location = New System.Drawing.Point(125, 124)
         Me.txtCOMUNE.MaxLength = 60
         Me.txtCOMUNE.Name = "txtCOMUNE"
-        Me.txtCOMUNE.Size = New System.Drawing.Size(230, 20)
+        Me.txtCOMUNE.Size = New System.Drawing.Size(220, 20)
         Me.txtCOMUNE.TabIndex = 10
         Me.txtCOMUNE.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2007
         '
@@ -282,7 +282,7 @@ Partial Class frmInputAzienda
         Me.txtPR.Location = New System.Drawing.Point(485, 124)
         Me.txtPR.MaxLength = 2
         Me.txtPR.Name = "txtPR"
-        Me.txtPR.Size = New System.Drawing.Size(230, 20)
+        Me.txtPR.Size = New System.Drawing.Size(220, 20)
         Me.txtPR.TabIndex = 12
         Me.txtPR.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2007
         '
@@ -301,7 +301,7 @@ Partial Class frmInputAzienda
         Me.txtCAP.Location = New System.Drawing.Point(125, 150)
         Me.txtCAP.MaxLength = 5
         Me.txtCAP.Name = "txtCAP"
-        Me.txtCAP.Size = New System.Drawing.Size(230, 20)
+        Me.txtCAP.Size = New System.Drawing.Size(220, 20)
         Me.txtCAP.TabIndex = 14
         Me.txtCAP.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2007
         '
@@ -320,7 +320,7 @@ Partial Class frmInputAzienda
         Me.txtINDIRIZZO.Location = New System.Drawing.Point(485, 150)
         Me.txtINDIRIZZO.MaxLength = 255
         Me.txtINDIRIZZO.Name = "txtINDIRIZZO"
-        Me.txtINDIRIZZO.Size = New System.Drawing.Size(230, 20)
+        Me.txtINDIRIZZO.Size = New System.Drawing.Size(220, 20)
         Me.txtINDIRIZZO.TabIndex = 16
         Me.txtINDIRIZZO.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2007
         '
@@ -339,7 +339,7 @@ Partial Class frmInputAzienda
         Me.txtTEL_FAX.Location = New System.Drawing.Point(125, 176)
         Me.txtTEL_FAX.MaxLength = 20
         Me.txtTEL_FAX.Name = "txtTEL_FAX"
-        Me.txtTEL_FAX.Size = New System.Drawing.Size(230, 20)
+        Me.txtTEL_FAX.Size = New System.Drawing.Size(220, 20)
         Me.txtTEL_FAX.TabIndex = 18
         Me.txtTEL_FAX.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2007
         '
@@ -357,7 +357,7 @@ Partial Class frmInputAzienda
         Me.txtEMAIL.Location = New System.Drawing.Point(485, 176)
         Me.txtEMAIL.MaxLength = 100
         Me.txtEMAIL.Name = "txtEMAIL"
-        Me.txtEMAIL.Size = New System.Drawing.Size(230, 20)
+        Me.txtEMAIL.Size = New System.Drawing.Size(220, 20)
         Me.txtEMAIL.TabIndex = 20
         Me.txtEMAIL.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2007
         '
@@ -376,7 +376,7 @@ Partial Class frmInputAzienda
         Me.txtCODICEATTIVITA.Location = New System.Drawing.Point(125, 202)
         Me.txtCODICEATTIVITA.MaxLength = 6
         Me.txtCODICEATTIVITA.Name = "txtCODICEATTIVITA"
-        Me.txtCODICEATTIVITA.Size = New System.Drawing.Size(230, 20)
+        Me.txtCODICEATTIVITA.Size = New System.Drawing.Size(220, 20)
         Me.txtCODICEATTIVITA.TabIndex = 22
         Me.txtCODICEATTIVITA.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2007
         '
@@ -395,7 +395,7 @@ Partial Class frmInputAzienda
         Me.txtCODICESEDE.Location = New System.Drawing.Point(485, 202)
         Me.txtCODICESEDE.MaxLength = 3
         Me.txtCODICESEDE.Name = "txtCODICESEDE"
-        Me.txtCODICESEDE.Size = New System.Drawing.Size(230, 20)
+        Me.txtCODICESEDE.Size = New System.Drawing.Size(220, 20)
         Me.txtCODICESEDE.TabIndex = 24
         Me.txtCODICESEDE.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2007
         '
@@ -414,7 +414,7 @@ Partial Class frmInputAzienda
         Me.txtRCF.Location = New System.Drawing.Point(125, 228)
         Me.txtRCF.MaxLength = 16
         Me.txtRCF.Name = "txtRCF"
-        Me.txtRCF.Size = New System.Drawing.Size(230, 20)
+        Me.txtRCF.Size = New System.Drawing.Size(220, 20)
         Me.txtRCF.TabIndex = 26
         Me.txtRCF.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2007
         '
@@ -433,7 +433,7 @@ Partial Class frmInputAzienda
         Me.txtRCODICECARICA.Location = New System.Drawing.Point(485, 228)
         Me.txtRCODICECARICA.MaxLength = 2
         Me.txtRCODICECARICA.Name = "txtRCODICECARICA"
-        Me.txtRCODICECARICA.Size = New System.Drawing.Size(230, 20)
+        Me.txtRCODICECARICA.Size = New System.Drawing.Size(220, 20)
         Me.txtRCODICECARICA.TabIndex = 28
         Me.txtRCODICECARICA.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2007
         '
@@ -452,7 +452,7 @@ Partial Class frmInputAzienda
         Me.txtRCOGNOME.Location = New System.Drawing.Point(125, 254)
         Me.txtRCOGNOME.MaxLength = 60
         Me.txtRCOGNOME.Name = "txtRCOGNOME"
-        Me.txtRCOGNOME.Size = New System.Drawing.Size(230, 20)
+        Me.txtRCOGNOME.Size = New System.Drawing.Size(220, 20)
         Me.txtRCOGNOME.TabIndex = 30
         Me.txtRCOGNOME.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2007
         '
@@ -471,7 +471,7 @@ Partial Class frmInputAzienda
         Me.txtRNOME.Location = New System.Drawing.Point(485, 254)
         Me.txtRNOME.MaxLength = 60
         Me.txtRNOME.Name = "txtRNOME"
-        Me.txtRNOME.Size = New System.Drawing.Size(230, 20)
+        Me.txtRNOME.Size = New System.Drawing.Size(220, 20)
         Me.txtRNOME.TabIndex = 32
         Me.txtRNOME.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2007
         '
@@ -490,7 +490,7 @@ Partial Class frmInputAzienda
         Me.txtRCFRS.Location = New System.Drawing.Point(125, 280)
         Me.txtRCFRS.MaxLength = 16
         Me.txtRCFRS.Name = "txtRCFRS"
-        Me.txtRCFRS.Size = New System.Drawing.Size(230, 20)
+        Me.txtRCFRS.Size = New System.Drawing.Size(220, 20)
         Me.txtRCFRS.TabIndex = 34
         Me.txtRCFRS.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2007
         '
@@ -509,7 +509,7 @@ Partial Class frmInputAzienda
         Me.txtINTCF.Location = New System.Drawing.Point(485, 280)
         Me.txtINTCF.MaxLength = 16
         Me.txtINTCF.Name = "txtINTCF"
-        Me.txtINTCF.Size = New System.Drawing.Size(230, 20)
+        Me.txtINTCF.Size = New System.Drawing.Size(220, 20)
         Me.txtINTCF.TabIndex = 36
         Me.txtINTCF.VisualStyle = Janus.Windows.GridEX.VisualStyle.Office2007
         '
@@ -575,7 +575,7 @@ Partial Class frmInputAzienda
         Me.cmdImportaAbaco.Name = "cmdImportaAbaco"
         Me.cmdImportaAbaco.Size = New System.Drawing.Size(98, 32)
         Me.cmdImportaAbaco.TabIndex = 8
-        Me.cmdImportaAbaco.Text = "Importa da Abaco"
+        Me.cmdImportaAbaco.Text = "Importa Abaco"
         Me.cmdImportaAbaco.ToolTipText = "Importa aziende da Abaco Enterprise"
         Me.cmdImportaAbaco.VisualStyle = Janus.Windows.UI.VisualStyle.Office2010
         '
