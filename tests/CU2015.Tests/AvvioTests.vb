@@ -104,6 +104,28 @@ Public Class AvvioTests
         End Try
     End Sub
 
+    ' Con un'azienda già presente "Nuova" chiede la licenza multiaziendale: senza, si apre
+    ' frmLicenza con il suo messaggio e l'azienda mostrata resta quella.
+    <Fact>
+    Public Sub SecondaAziendaSenzaLicenzaMultiaziendale()
+        DatabaseDiProva.NuovoDatabase()
+        basModulo.CodAnaAzienda = ""
+        basModulo.SalvaAB_AZIENDE("01234567890", False, "", "", "ALFA SRL", "", "", "", "", "", "", "", "", "", "", "", "", "", "", False, "")
+        Dim Aziende As New frmInputAzienda
+        Try
+            Aziende.Show()
+            Clic(Aziende, "cmdNuova")
+            Dim Licenza = Application.OpenForms.OfType(Of frmLicenza).Single()
+            Assert.Contains("impossibile creare una nuova azienda", Licenza.Controls.Find("txtMessaggio", True)(0).Text)
+            Assert.Equal("ALFA SRL", Testo(Aziende, "txtRS").Text)
+            Assert.NotEqual("", basModulo.CodAnaAzienda)
+        Finally
+            For Each F As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                F.Dispose()
+            Next
+        End Try
+    End Sub
+
     ' Le opzioni di stampa: la conferma imposta ordinamento, valore e pagine 8 e 9; una seconda
     ' apertura annullata lascia vuoto l'ordinamento (niente stampa).
     <Fact>
