@@ -1,0 +1,203 @@
+Imports System.Drawing
+Imports System.IO
+Imports System.Reflection
+Imports CU2015
+
+' I lavori sul modello (frmModello) e sui percipienti (frmCU, frmImportaCSV, frmRicercaCU), fatti
+' dal codice dei form del programma sull'istanza predefinita di frmModello, come li fa il programma.
+Public Class ModelloTests
+    Implements IDisposable
+
+    Private Risposte As Timer
+    Private ReadOnly Titoli As New List(Of String)
+
+    ' L'istanza predefinita di frmModello, quella che usano frmCU, frmImportaCSV e frmRicercaCU
+    Private Shared Property Modello As frmModello
+        Get
+            Return Global.CU2015.My.MyProject.Forms.frmModello
+        End Get
+        Set(ByVal value As frmModello)
+            Global.CU2015.My.MyProject.Forms.frmModello = value
+        End Set
+    End Property
+
+    Public Sub New()
+        DatabaseDiProva.NuovoDatabase()
+        CodAnaAzienda = "PROVA"
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Risposte IsNot Nothing Then Risposte.Dispose()
+        Modello.Hide()
+        Modello = Nothing
+    End Sub
+
+    ' Un modello nuovo (ID 0) o salvato, del tipo dato, aperto e mostrato come lo apre
+    ' frmGestioneModello; da qui ogni finestra modale (messaggi, scelta dei file) riceve Sì, OK,
+    ' Apri o Salva
+    Private Sub ApriModello(ByVal Tipo As String, ByVal ID As Long)
+        If Risposte Is Nothing Then
+            Risposte = New Timer With {.Interval = 100}
+            AddHandler Risposte.Tick, AddressOf Rispondi
+            Risposte.Start()
+        End If
+        Modello.Hide()
+        Modello = Nothing
+        Modello.CreaColonne(Tipo)
+        Modello.RichiamaModelloEsistente(ID)
+        Modello.Show()
+    End Sub
+
+    Private Sub Rispondi(ByVal sender As Object, ByVal e As EventArgs)
+        For Each F As Form In Application.OpenForms
+            If Not F.Modal Then Continue For
+            Titoli.Add(F.Text)
+            F.Controls.OfType(Of Button)().First(Function(b) {"Yes", "Sì", "OK", "Open", "Apri", "Save", "Salva"}.Contains(b.Text)).PerformClick()
+            Exit For
+        Next
+    End Sub
+
+    ' Un metodo privato di un form (gestore di evento, Salva) chiamato come lo chiama il form
+    Private Shared Sub Esegui(ByVal Oggetto As Object, ByVal Nome As String, ParamArray Argomenti() As Object)
+        Oggetto.GetType().GetMethod(Nome, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Oggetto, Argomenti)
+    End Sub
+
+    ' Un percipiente nuovo, come lo passa frmCU ad AggiungiRiga; con un compenso, col suo quadro H
+    Private Shared Sub Percipiente(ByVal CF As String, ByVal Cognome As String, ByVal Anomalo As Boolean, Optional ByVal Compenso As Decimal = 0)
+        SvuotaDati(True)
+        For i As Integer = 1 To 25
+            Dato(i) = ""
+        Next
+        Dato(1) = CF : Dato(2) = Cognome
+        Dato(22) = False : Dato(23) = (Compenso <> 0) : Dato(24) = Anomalo
+        Dato(26) = 0 : Dato(27) = If(Compenso <> 0, 1, 0) : Dato(28) = "0" : Dato(29) = "0" : Dato(30) = "000000"
+        AU001001 = "A" : AU001002 = "" : AU001003 = False
+        For i As Integer = 4 To 23
+            GetType(basModulo).GetField("AU0010" & i.ToString("00")).SetValue(Nothing, If(i = 4, Compenso, 0D))
+        Next
+        Modello.AggiungiRiga(False, 1, 0, False)
+    End Sub
+
+    ' I file d'esempio scritti dal programma hanno le colonne che l'import vuole: con due
+    ' percipienti ciascuno si importano, H (44 colonne) e G (280)
+    <Fact>
+    Public Sub FileEsempioEImportCsvQuadriHeG()
+        ApriModello("0", 0)
+        Using Importa As New frmImportaCSV
+            For Each Quadro As String In {"H", "G"}
+                Dim FileCsv As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), If(Quadro = "H", "H_autonomo.csv", "G_dipendenti.csv"))
+                Importa.optQuadroH.Checked = (Quadro = "H")
+                Importa.optQuadroG.Checked = (Quadro = "G")
+                Esegui(Importa, "cmdGeneraFileEsempio_Click", Nothing, EventArgs.Empty)
+                Dim Colonne As Integer = File.ReadAllText(FileCsv).Split(";"c).Length
+                Assert.Equal(If(Quadro = "H", 44, 280), Colonne)
+                For Each CF As String In {"RSSMRA85T10A562S", "BNCLRA90A41H501F"}
+                    Dim Celle(Colonne - 1) As String
+                    ' Il compenso: AU001004 (colonna 24) in H, DB001001 (colonna 21) in G
+                    Celle(0) = CF : Celle(1) = "COGNOME" : Celle(If(Quadro = "H", 24, 21)) = "1000"
+                    File.AppendAllText(FileCsv, vbCrLf & String.Join(";", Celle))
+                Next
+                Importa.OpenFileDialogCSV.FileName = FileCsv
+                Esegui(Importa, "cmdImporta_Click", Nothing, EventArgs.Empty)
+                File.Delete(FileCsv)
+            Next
+        End Using
+        Dim D As DataTable = Modello.dsD.Tables("D")
+        Assert.Equal({1L, 2L, 3L, 4L}, D.Rows.Cast(Of DataRow).Select(Function(r) CLng(r("PROGRESSIVO"))).OrderBy(Function(p) p))
+        Assert.Equal(2, Modello.dsH.Tables("H").Select("AU001004 = 1000").Length)
+        Assert.Equal(2, Modello.dsG1.Tables("G1").Select("DB001001 = 1000").Length)
+        Assert.Equal(2, Modello.dsG2.Tables("G2").Rows.Count)
+        Assert.DoesNotContain(Titoli, Function(t) t.StartsWith("Errore"))
+    End Sub
+
+    ' Uscendo dal codice fiscale la scheda del percipiente compila comune e provincia di nascita,
+    ' data e sesso
+    <Fact>
+    Public Sub SchedaCompilataDalCodiceFiscale()
+        ApriModello("0", 0)
+        Using Scheda As New frmCU
+            Scheda.Rigo(False, False, False, 0)
+            Scheda.txtCF.Text = "BNCLRA90A41H501F"
+            Esegui(Scheda, "txtCF_LostFocus", Nothing, EventArgs.Empty)
+            Assert.Equal("ROMA", Scheda.txtCOMUNENASCITA.Text)
+            Assert.Equal("RM", Scheda.txtPRNASCITA.Text)
+            Assert.Equal("01/01/1990", Scheda.txtDATANASCITA.Text)
+            Assert.Equal("F", Scheda.cmbSESSO.SelectedValue)
+        End Using
+    End Sub
+
+    ' Col filtro attivo la griglia mostra solo i percipienti che contengono il testo; tolto, tutti
+    <Fact>
+    Public Sub FiltroPercipienti()
+        ApriModello("0", 0)
+        Percipiente("RSSMRA85T10A562S", "ROSSI", False)
+        Percipiente("BNCLRA90A41H501F", "BIANCHI", False)
+        Modello.txtFiltro.Text = "BIANCHI"
+        Assert.Equal(2, Modello.rptcD.RowCount)
+        Modello.chkAttivaFiltro.Checked = True
+        Assert.Equal("BNCLRA90A41H501F", Assert.Single(Modello.rptcD.GetDataRows()).Cells(1).Value)
+        Modello.chkAttivaFiltro.Checked = False
+        Assert.Equal(2, Modello.rptcD.RowCount)
+    End Sub
+
+    ' Un percipiente con dato anomalo accende l'etichetta delle anomalie e la sua riga è in rosso
+    <Fact>
+    Public Sub EtichettaAnomalieERigheInRosso()
+        ApriModello("0", 0)
+        Modello.tabModello.TabPages("UiTabPagePercipienti").Selected = True
+        Percipiente("RSSMRA85T10A562S", "ROSSI", False)
+        Assert.False(Modello.lblAnamalieDettagli.Visible)
+        Percipiente("BNCLRA90A41H501F", "BIANCHI", True)
+        Assert.True(Modello.lblAnamalieDettagli.Visible)
+        Assert.Equal(Color.Red, Modello.rptcD.Rows(1).DefaultCellStyle.ForeColor)
+        Assert.NotEqual(Color.Red, Modello.rptcD.Rows(0).DefaultCellStyle.ForeColor)
+    End Sub
+
+    ' Un percipiente nuovo con due moduli G e un modulo H li tiene tutti dopo il salvataggio e la
+    ' riapertura; il percipiente selezionato nella griglia resta com'era
+    <Fact>
+    Public Sub DueModuliGEUnModuloHDopoSalvaERiapri()
+        ApriModello("0", 0)
+        Percipiente("BNCLRA90A41H501F", "BIANCHI", False)
+        Modello.rptcD.Row = 0
+        Using Scheda As New frmCU
+            Scheda.Rigo(False, False, False, 0)
+            Scheda.txtCF.Text = "RSSMRA85T10A562S"
+            Scheda.txtCOGNOME.Text = "ROSSI"
+            Scheda.chkQuadroG.Checked = True
+            Scheda.chkQuadroH.Checked = True
+            Scheda.txtAU001004.Value = 500D
+            Scheda.txtDB001001.Value = 1000D
+            Esegui(Scheda, "cmdNuovoModuloG_Click", Nothing, EventArgs.Empty)
+            Scheda.txtDB001001.Value = 2000D
+            Esegui(Scheda, "cmdOK_Click", Nothing, EventArgs.Empty)
+        End Using
+        Esegui(Modello, "Salva")
+        ApriModello("0", CLng(Modello.lblID.Text))
+        Assert.Equal({"BIANCHI", "ROSSI"}, Modello.dsD.Tables("D").Rows.Cast(Of DataRow).Select(Function(r) CStr(r("COGNOME"))).OrderBy(Function(c) c))
+        Assert.Equal({1000D, 2000D}, Modello.dsG1.Tables("G1").Select("CF = 'RSSMRA85T10A562S'", "MODULO").Select(Function(r) CDec(r("DB001001"))))
+        Assert.Equal(500D, CDec(Assert.Single(Modello.dsH.Tables("H").Select("CF = 'RSSMRA85T10A562S'"))("AU001004")))
+        Assert.DoesNotContain(Titoli, Function(t) t.StartsWith("Errore"))
+    End Sub
+
+    ' Una certificazione di un modello ordinario salvato, col suo quadro H, si richiama in un
+    ' modello sostitutivo come invio sostitutivo (TIPOINVIO "1")
+    <Fact>
+    Public Sub RichiamoInModelloSostitutivo()
+        ApriModello("0", 0)
+        Percipiente("RSSMRA85T10A562S", "ROSSI", False, 750D)
+        Esegui(Modello, "Salva")
+        ApriModello("1", 0)
+        Using Ricerca As New frmRicercaCU
+            Ricerca.Show()
+            Ricerca.rptcD.GetDataRows()(0).Cells(0).Value = True
+            Esegui(Ricerca, "cmdOk_Click", Nothing, EventArgs.Empty)
+        End Using
+        Dim Riga As DataRow = Assert.Single(Modello.dsD.Tables("D").Rows.Cast(Of DataRow))
+        Assert.Equal("ROSSI", Riga("COGNOME"))
+        Assert.Equal("1", Riga("TIPOINVIO"))
+        Assert.Equal(750D, CDec(Assert.Single(Modello.dsH.Tables("H").Select("PROGRESSIVO = " & Riga("PROGRESSIVO")))("AU001004")))
+        Assert.DoesNotContain(Titoli, Function(t) t.StartsWith("Errore"))
+    End Sub
+
+End Class
