@@ -200,4 +200,39 @@ Public Class ModelloTests
         Assert.DoesNotContain(Titoli, Function(t) t.StartsWith("Errore"))
     End Sub
 
+    ' Il quadro H dai movimenti delle ritenute della contabilità (stubs/Abaco/Abaco.sql): un
+    ' percipiente per codice tributo, nascita dal codice fiscale, compensi sommati
+    <Fact>
+    Public Sub QuadroHDallaContabilita()
+        Dim Abaco As String = Path.Combine(Path.GetTempPath(), "Abaco-" & Guid.NewGuid().ToString("N") & ".mdb")
+        Dim Conn As New ADODB.Connection
+        Conn.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Abaco & ";"
+        Conn.Open()
+        Dim Schema As String = Path.Combine(Path.GetDirectoryName(GetType(ModelloTests).Assembly.Location), "../../../../../stubs/Abaco/Abaco.sql")
+        For Each Istruzione As String In System.Text.RegularExpressions.Regex.Split(File.ReadAllText(Schema), ";\s*$", System.Text.RegularExpressions.RegexOptions.Multiline)
+            If Trim(Istruzione) <> "" Then Conn.Execute(Istruzione)
+        Next
+        Conn.Execute("INSERT INTO Anagrafiche (CodiceAna, CodiceFiscale, RagioneSociale, Persona, Comune, Provincia) VALUES ('P1', 'BNCLRA90A41H501F', 'BIANCHI', 1, 'TORINO', 'TO')")
+        Conn.Execute("INSERT INTO MovRA (CODICEAZ, CodiceAna, TipoTributo, DataOperazione, AzioneSuRitenuta, TotaleCorrisposto, Imponibile, ImportoRitenuta) VALUES ('PROVA', 'P1', 'A', '2014-03-10', 'R', 1000, 1000, 200), ('PROVA', 'P1', 'A', '2014-09-10', 'R', 500, 500, 100)")
+        Conn.Close()
+        Dim Impostazioni As New Dictionary(Of String, String) From {{"CartellaProgramma", Path.GetDirectoryName(Abaco)}, {"TipoServer", "ACCESS"}, {"PathDBAccess", Abaco}}
+        Try
+            For Each I In Impostazioni
+                SaveSetting("AbaAziendale", "Costanti", I.Key, I.Value)
+            Next
+            ApriModello("0", 0)
+            Esegui(Modello, "ImportQuadroH_Da_Abaco")
+        Finally
+            For Each I In Impostazioni
+                DeleteSetting("AbaAziendale", "Costanti", I.Key)
+            Next
+        End Try
+        Dim D As DataRow = Assert.Single(Modello.dsD.Tables("D").Rows.Cast(Of DataRow))
+        Assert.Equal({"BNCLRA90A41H501F", "F", "01/01/1990", "ROMA"}, {D("CF"), D("SESSO"), D("DATANASCITA"), D("COMUNENASCITA")})
+        Dim H As DataRow = Assert.Single(Modello.dsH.Tables("H").Rows.Cast(Of DataRow))
+        Assert.Equal("A", H("AU001001"))
+        Assert.Equal(1500D, CDec(H("AU001004")))
+        Assert.DoesNotContain(Titoli, Function(t) t.StartsWith("Errore"))
+    End Sub
+
 End Class
