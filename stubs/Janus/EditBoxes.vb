@@ -158,7 +158,7 @@ Namespace Janus.Windows.GridEX.EditControls
                 Return MyBase.Text
             End Get
             Set(ByVal value As String)
-                MyBase.Text = value
+                MyBase.Text = If(value, "")
             End Set
         End Property
     End Class
