@@ -223,7 +223,7 @@ Public Class AvvioTests
     End Sub
 
     ' Fa clic sul comando Key di una barra di frmModello (menu e sottomenu compresi).
-    Private Shared Sub Comando(ByVal F As Form, ByVal Key As String)
+    Friend Shared Sub Comando(ByVal F As Form, ByVal Key As String)
         Dim Cerca As Func(Of ToolStripItemCollection, ToolStripItem) = Nothing
         Cerca = Function(Voci)
                     For Each V As ToolStripItem In Voci

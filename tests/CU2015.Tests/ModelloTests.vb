@@ -153,6 +153,24 @@ Public Class ModelloTests
         Assert.NotEqual(Color.Red, Modello.rptcD.Rows(0).DefaultCellStyle.ForeColor)
     End Sub
 
+    ' Dal menu: "Elimina Rigo" toglie il percipiente selezionato col suo quadro H, "Elimina tutti",
+    ' confermato, toglie gli altri
+    <Fact>
+    Public Sub EliminaPercipienteETuttiIPercipienti()
+        ApriModello("0", 0)
+        Percipiente("RSSMRA85T10A562S", "ROSSI", False, 750D)
+        Percipiente("BNCLRA90A41H501F", "BIANCHI", False, 300D)
+        Percipiente("VRDLGU80A01L219X", "VERDI", False, 100D)
+        Modello.tabModello.TabPages("UiTabPagePercipienti").Selected = True
+        Modello.rptcD.Row = 0
+        AvvioTests.Comando(Modello, "cmdElimina")
+        Assert.Equal({"BIANCHI", "VERDI"}, Modello.rptcD.GetDataRows().Select(Function(r) CStr(r.Cells(2).Value)))
+        Assert.Equal({300D, 100D}, Modello.dsH.Tables("H").Select("", "", DataViewRowState.CurrentRows).Select(Function(r) CDec(r("AU001004"))))
+        AvvioTests.Comando(Modello, "cmdEliminaQuadro")
+        Assert.Equal(0, Modello.rptcD.RowCount)
+        Assert.Empty(Modello.dsH.Tables("H").Select("", "", DataViewRowState.CurrentRows))
+    End Sub
+
     ' Un percipiente nuovo con due moduli G e un modulo H li tiene tutti dopo il salvataggio e la
     ' riapertura; il percipiente selezionato nella griglia resta com'era
     <Fact>
