@@ -40,7 +40,7 @@ Public Class StampaTests
         Next
         AddHandler Risposte.Tick, Sub()
                                       For Each F As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                          If Not F.Modal Then Continue For
+                                          If Not F.Modal OrElse TypeOf F Is frmFitroStampa Then Continue For
                                           Messaggi.Add(CStr(F.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(F)))
                                           ' Chiusa, la domanda "Vuoi aprire il file?" vale No
                                           F.Close()
@@ -55,11 +55,26 @@ Public Class StampaTests
 
     ' "Stampa Certificazione Unica": un solo PDF sulla scrivania, con le pagine nell'ordine in cui
     ' il codice le crea (1, 2; ROSSI 3, 4, 5, 6, 8, 9; VERDI 3, 7, 8, 9) e i valori del modello
+    ' (dal menu di frmModello, con le opzioni di frmFitroStampa: per codice fiscale, pagine 8 e 9)
     <Fact>
     Public Sub StampaDelModelloInUnPdf()
-        Dim S As New DllStampaModello.clsStampaModello
-        Assert.True(S.IniziaStampa(Pagine, CStr(ID), basModulo.ConnessioneVista, "PROVA", 0, "CF", "", True))
-        S.StampaDefinitivamente()
+        basModulo.CodAnaAzienda = "PROVA"
+        Dim Modello As New frmModello
+        Try
+            Modello.CreaColonne("0")
+            Modello.RichiamaModelloEsistente(ID)
+            Modello.Show()
+            AddHandler Risposte.Tick, Sub()
+                                          Dim Opzioni = Application.OpenForms.OfType(Of frmFitroStampa)().FirstOrDefault()
+                                          If Opzioni Is Nothing OrElse Not Opzioni.Modal Then Return
+                                          Opzioni.cmbOrdinamento.SelectedValue = "CF"
+                                          Opzioni.chkP852.Checked = True
+                                          Opzioni.cmdOk.PerformClick()
+                                      End Sub
+            AvvioTests.Comando(Modello, "cmdStampaModello")
+        Finally
+            Modello.Dispose()
+        End Try
 
         Dim Domanda As String = Messaggi.Single()
         Assert.StartsWith("Il file PDF è stato salvato nella cartella ", Domanda)
