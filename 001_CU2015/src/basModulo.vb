@@ -464,10 +464,16 @@ errreturn:
 
         Catch ex As Exception
             ' Reached when the shell cannot open the target, for example a file type with no
-            ' associated program. This shows the Open With dialog. An exception from this second
-            ' Start reaches the caller.
+            ' associated program. This shows the Open With dialog; without Windows' rundll32 (Mono
+            ' on Linux) xdg-open opens the target. An exception from this second Start reaches the
+            ' caller.
             myProcess.StartInfo.FileName = "rundll32.exe"
             myProcess.StartInfo.Arguments = "shell32.dll,OpenAs_RunDLL " & ILink
+            If Not System.IO.File.Exists(System.IO.Path.Combine(SysDir, "rundll32.exe")) Then
+                myProcess.StartInfo.FileName = "xdg-open"
+                myProcess.StartInfo.Arguments = """" & ILink.Replace("\"c, System.IO.Path.DirectorySeparatorChar) & """"
+                myProcess.StartInfo.UseShellExecute = False
+            End If
             myProcess.Start()
 
         End Try

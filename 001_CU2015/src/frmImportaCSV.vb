@@ -324,7 +324,7 @@ Public Class frmImportaCSV
                     sw.Write("DC001038;")
                     sw.Write("DC001039;")
                     sw.Write("DC001040;")
-                    sw.Write("Annotazioni")
+                    sw.Write("Annotazioni;")
                     sw.Write("ORDINE USO INTERNO")
 
                     sw.Close()
@@ -401,7 +401,7 @@ Public Class frmImportaCSV
                     sw.Write("AU001020;")
                     sw.Write("AU001021;")
                     sw.Write("AU001022;")
-                    sw.Write("AU001023")
+                    sw.Write("AU001023;")
                     sw.Write("ORDINE USO INTERNO")
 
                     sw.Close()

@@ -12,6 +12,8 @@ Public Class frmPrintPreview
 
     Private Sub cmdStampa_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdStampa.Click
         On Error GoTo Errore
+        ' The preview leaves its own print controller on the document (Mono): print to the printer.
+        ppcAnteprima.Document.PrintController = New System.Drawing.Printing.StandardPrintController
         ppcAnteprima.Document.Print()
         Exit Sub
 Errore:

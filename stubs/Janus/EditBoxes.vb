@@ -131,6 +131,14 @@ Namespace Janus.Windows.GridEX.EditControls
         End Property
 
         Public Property VisualStyle() As VisualStyle
+
+        ' The value's box ends where the arrows begin (Mono lays it under them, hiding a value on the right).
+        Protected Overrides Sub OnLayout(ByVal e As LayoutEventArgs)
+            MyBase.OnLayout(e)
+            Dim casella As Control = Controls.OfType(Of TextBox)().FirstOrDefault()
+            Dim frecce As Control = Controls.Cast(Of Control)().FirstOrDefault(Function(c) Not TypeOf c Is TextBox)
+            If casella IsNot Nothing AndAlso frecce IsNot Nothing Then casella.Width = frecce.Left - casella.Left
+        End Sub
     End Class
 
     Public Class MaskedEditBox

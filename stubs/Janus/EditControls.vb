@@ -37,6 +37,16 @@ Namespace Janus.Windows.EditControls
                 mSuggerimento.SetToolTip(Me, value)
             End Set
         End Property
+
+        ' Mono draws no caption taller than the button less 9 pixels: the button writes it then.
+        Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
+            MyBase.OnPaint(e)
+            If Type.GetType("Mono.Runtime") Is Nothing OrElse ClientSize.Height - Padding.Vertical - 9 >= Font.Height Then Return
+            Using formato As New Drawing.StringFormat With {.Alignment = Drawing.StringAlignment.Center, .LineAlignment = Drawing.StringAlignment.Center,
+                                                            .HotkeyPrefix = Drawing.Text.HotkeyPrefix.Hide}
+                e.Graphics.DrawString(Text, Font, If(Enabled, Drawing.SystemBrushes.ControlText, Drawing.SystemBrushes.GrayText), ClientRectangle, formato)
+            End Using
+        End Sub
     End Class
 
     Public Class UICheckBox

@@ -28,8 +28,9 @@ Namespace Janus.Windows.GridEX
         WhileTyping
     End Enum
 
+    ' Left at 0, the print document keeps the columns' widths over as many pages as they need
     Public Enum FitColumnsMode
-        SizingColumns
+        SizingColumns = 1
     End Enum
 
     Public Enum InheritableBoolean

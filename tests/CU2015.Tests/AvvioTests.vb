@@ -149,9 +149,9 @@ Public Class AvvioTests
         End Try
     End Sub
 
-    ' Dal menu di frmModello: Informazioni su (nome e versione) e la stampa della lista in anteprima.
+    ' Dal menu di frmModello: Informazioni su (nome e versione); la stampa della lista è in StampaTests.
     <Fact>
-    Public Sub InformazioniEAnteprimaDalMenuDelModello()
+    Public Sub InformazioniDalMenuDelModello()
         DatabaseDiProva.NuovoDatabase()
         Dim Modello As New frmModello
         Try
@@ -161,12 +161,6 @@ Public Class AvvioTests
             Comando(Modello, "cmdInformazioniSu")
             Dim Informazioni = Application.OpenForms.OfType(Of frmAbout).Single()
             Assert.Contains(GetType(frmAbout).Assembly.GetName().Version.ToString(), Informazioni.Controls.Find("lblVersione", True)(0).Text)
-            ' La lista si stampa dalla scheda dei percipienti
-            CType(Modello.Controls.Find("tabModello", True)(0), TabControl).SelectedIndex = 2
-            Comando(Modello, "cmdStampaLista")
-            Dim Anteprima = Application.OpenForms.OfType(Of frmPrintPreview).Single()
-            Assert.Same(Modello, Anteprima.Owner)
-            Assert.IsType(Of GridEXPrintDocument)(CType(Anteprima.Controls.Find("ppcAnteprima", True)(0), PrintPreviewControl).Document)
         Finally
             For Each F As Form In Application.OpenForms.Cast(Of Form)().ToList()
                 F.Dispose()

@@ -51,4 +51,12 @@ Public Class FunzioniTests
         Assert.Equal("", ComuneNascitaDaCodiceFiscale("RSSMRA85T10Z999S"))
     End Sub
 
+    ' Provincia e codice catastale dal nome del comune, senza badare alle maiuscole come Jet
+    <Fact>
+    Public Sub ProvinciaECodiceDalNomeDelComune()
+        DatabaseDiProva.NuovoDatabase()
+        Assert.Equal("TO", ProvinciaDaComune("Torino"))
+        Assert.Equal("L219", CodiceComuneDaComune("Torino"))
+    End Sub
+
 End Class

@@ -79,7 +79,7 @@ Public Class ModelloTests
     End Sub
 
     ' I file d'esempio scritti dal programma hanno le colonne che l'import vuole: con due
-    ' percipienti ciascuno si importano, H (44 colonne) e G (280)
+    ' percipienti ciascuno si importano, H (45 colonne) e G (281)
     <Fact>
     Public Sub FileEsempioEImportCsvQuadriHeG()
         ApriModello("0", 0)
@@ -90,7 +90,7 @@ Public Class ModelloTests
                 Importa.optQuadroG.Checked = (Quadro = "G")
                 Esegui(Importa, "cmdGeneraFileEsempio_Click", Nothing, EventArgs.Empty)
                 Dim Colonne As Integer = File.ReadAllText(FileCsv).Split(";"c).Length
-                Assert.Equal(If(Quadro = "H", 44, 280), Colonne)
+                Assert.Equal(If(Quadro = "H", 45, 281), Colonne)
                 For Each CF As String In {"RSSMRA85T10A562S", "BNCLRA90A41H501F"}
                     Dim Celle(Colonne - 1) As String
                     ' Il compenso: AU001004 (colonna 24) in H, DB001001 (colonna 21) in G
@@ -108,6 +108,36 @@ Public Class ModelloTests
         Assert.Equal(2, Modello.dsG1.Tables("G1").Select("DB001001 = 1000").Length)
         Assert.Equal(2, Modello.dsG2.Tables("G2").Rows.Count)
         Assert.DoesNotContain(Titoli, Function(t) t.StartsWith("Errore"))
+    End Sub
+
+    ' "Specifiche tecniche": senza la shell di Windows il PDF va a xdg-open (qui uno script che
+    ' scrive quello che riceve) col suo percorso di questo sistema, e il programma resta su
+    <Fact>
+    Public Sub SpecificheTecnicheAperteConXdgOpen()
+        Dim Cartella As String = Path.Combine(Path.GetTempPath(), "CU2015-xdg-" & Guid.NewGuid().ToString("N"))
+        Dim Ricevuto As String = Path.Combine(Cartella, "ricevuto")
+        Directory.CreateDirectory(Cartella)
+        File.WriteAllText(Path.Combine(Cartella, "xdg-open"), "#!/bin/sh" & vbLf & "echo ""$@"" > '" & Ricevuto & "'" & vbLf)
+        Process.Start("chmod", "+x " & Path.Combine(Cartella, "xdg-open")).WaitForExit()
+        Dim Percorso As String = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", Cartella & ":" & Percorso)
+        Try
+            ApriModello("0", 0)
+            Using Importa As New frmImportaCSV
+                Importa.Show()
+                Importa.cmdSpecifiche.PerformClick()
+                For i As Integer = 1 To 100
+                    If File.Exists(Ricevuto) Then Exit For
+                    Threading.Thread.Sleep(100)
+                Next
+                Assert.True(Importa.Visible)
+            End Using
+        Finally
+            Environment.SetEnvironmentVariable("PATH", Percorso)
+        End Try
+        Assert.Equal(Path.GetDirectoryName(CartellaDtb) & "/Modelli/Pagine/Specifiche_CU_2015.pdf", File.ReadAllText(Ricevuto).Trim())
+        Assert.True(Modello.Visible)
+        Assert.Empty(Titoli)
     End Sub
 
     ' Uscendo dal codice fiscale la scheda del percipiente compila comune e provincia di nascita,

@@ -93,6 +93,48 @@ Public Class StampaTests
         Assert.Contains("VRDLGU80A01F205X", Testo(11).Replace(" ", ""))
     End Sub
 
+    ' "Stampa elenco percipienti" dal menu di frmModello e "Stampa" della sua anteprima: la coda PDF
+    ' di CUPS (.ci/run la crea) scrive nella cartella PDF della home la lista con titolo, righe e data
+    <Fact>
+    Public Sub ElencoPercipientiStampatoDallAnteprima()
+        basModulo.CodAnaAzienda = "PROVA"
+        Dim Coda As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        Dim Inizio As DateTime = Now.AddSeconds(-1)
+        Dim Modello As New frmModello
+        Try
+            Modello.CreaColonne("0")
+            Modello.RichiamaModelloEsistente(ID)
+            Modello.Show()
+            ' La lista si stampa dalla scheda dei percipienti
+            Modello.tabModello.SelectedIndex = 2
+            AvvioTests.Comando(Modello, "cmdStampaLista")
+            Dim Anteprima = Application.OpenForms.OfType(Of frmPrintPreview).Single()
+            Assert.Same(Modello, Anteprima.Owner)
+            ' L'anteprima mostra le pagine, poi "Stampa"
+            Application.DoEvents()
+            Anteprima.cmdStampa.PerformClick()
+        Finally
+            For Each F As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                F.Dispose()
+            Next
+        End Try
+
+        ' Il lavoro è finito quando CUPS non ne ha più in coda
+        Dim Nuovo As String = Nothing
+        For i As Integer = 1 To 300
+            If Directory.Exists(Coda) Then Nuovo = Directory.GetFiles(Coda, "*.pdf").FirstOrDefault(Function(f) File.GetLastWriteTime(f) >= Inizio)
+            If Nuovo IsNot Nothing AndAlso Comando("lpstat", "-o") = "" Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Dim Testo As String = String.Concat(TestoPdf(Nuovo))
+        File.Delete(Nuovo)
+        Assert.Contains("ALFA COSTRUZIONI SRL - Percipienti", Testo)
+        Assert.Contains("RSSMRA70A01H501U", Testo)
+        Assert.Contains("VERDI", Testo)
+        Assert.Contains(Today.ToString("dd/MM/yyyy"), Testo)
+        Assert.Empty(Messaggi)
+    End Sub
+
     ' "Stampa singole certificazioni selezionate": il PDF del solo percipiente, chiamato col suo
     ' CF, nella cartella scelta, senza le pagine della ditta e senza domanda
     <Fact>
@@ -132,10 +174,14 @@ Public Class StampaTests
     ' Il testo di ogni pagina del PDF (pdftotext separa le pagine con un salto pagina)
     Private Shared Function TestoPdf(ByVal Nome As String) As String()
         Assert.True(File.Exists(Nome), Nome)
-        Using P As Process = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & Nome & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-            Dim Testo As String = P.StandardOutput.ReadToEnd()
+        Return Comando("pdftotext", "-layout """ & Nome & """ -").TrimEnd(ChrW(12)).Split(ChrW(12))
+    End Function
+
+    ' Quello che un comando scrive
+    Private Shared Function Comando(ByVal Nome As String, ByVal Argomenti As String) As String
+        Using P As Process = Process.Start(New ProcessStartInfo(Nome, Argomenti) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            Comando = P.StandardOutput.ReadToEnd()
             P.WaitForExit()
-            Return Testo.TrimEnd(ChrW(12)).Split(ChrW(12))
         End Using
     End Function
 
