@@ -14,7 +14,7 @@ Module basConversioni
 
         ' Each part is zero-padded to three digits, so version 1.2.5 gives "001002005". Strings of
         ' equal width sort like the versions while every part stays below 1000.
-        VersioneCheConverte = Format(My.Application.Info.Version.Major, "000") & Format(My.Application.Info.Version.Minor, "000") & Format(My.Application.Info.Version.Revision, "000")
+        VersioneCheConverte = Format(My.Application.Info.Version.Major, "000") & Format(My.Application.Info.Version.Minor, "000") & Format(My.Application.Info.Version.Build, "000")
         ' This value is kept when _RELEASE is empty or when any of Major, Minor or Revision is
         ' NULL or not numeric.
         VersioneDatabase = "001000000"
@@ -52,7 +52,7 @@ Module basConversioni
             End If
             Rs!Major = Format(My.Application.Info.Version.Major, "000")
             Rs!Minor = Format(My.Application.Info.Version.Minor, "000")
-            Rs!Revision = Format(My.Application.Info.Version.Revision, "000")
+            Rs!Revision = Format(My.Application.Info.Version.Build, "000")
             Rs.Update()
             Rs.Close()
         End If
@@ -217,6 +217,7 @@ Errore:
 
         Try
             R.Open("SELECT TOP 1 * FROM " & NOME & "", Base, 1, 1)
+            R.Close()
         Catch ex As Exception
             Flag = False
         End Try
@@ -263,6 +264,7 @@ Errore:
     ''' </summary>
     Private Sub CreaChiave(ByVal Tabella As String, ByVal CampiChiaveDivisiDaVirgola As String)
         Dim Stringa As String
+        Fase = "creazione della chiave di " & Tabella
         Stringa = "ALTER TABLE " & Tabella & " DROP CONSTRAINT PrimaryKey"
         On Error GoTo errore1
         Base.Execute(Stringa)
