@@ -678,7 +678,8 @@ VSDA:
 
     Public Function FmtSQLPar(ByVal Par As String) As String
 
-        For i% = 1 To Len(Par)
+        Dim i% = 1
+        Do While i% <= Len(Par)
             If Mid(Par, i%, 1) = "'" Then
                 ' Each quote is doubled so the value can sit inside a quoted SQL literal, and i%
                 ' then skips past the inserted quote so it is not doubled again: D'Amico becomes
@@ -686,7 +687,8 @@ VSDA:
                 Par = Left(Par, i%) & "'" & Mid(Par, i% + 1)
                 i% = i% + 1
             End If
-        Next
+            i% = i% + 1
+        Loop
 
         FmtSQLPar = Par
 
@@ -1211,7 +1213,7 @@ errreturn:
                         If Trim(riga) = "" Then
                         Else
                             ' The first 20 characters must match the header prefix exactly, spaces
-                            ' included. Only the first line read is checked: NessunoTipoA turns
+                            ' included. Only the first non-blank line is checked: NessunoTipoA turns
                             ' False after it, so later record types pass.
                             If Not Mid(riga, 1, 20) = "A              CUR15" Then
                                 If NessunoTipoA = True Then
@@ -1220,8 +1222,8 @@ errreturn:
                                     Exit Do
                                 End If
                             End If
+                            NessunoTipoA = False
                         End If
-                        NessunoTipoA = False
                         TipoRecord = Trim(Mid(riga, 1, 1))
                         ' Records are classified by their first character. More than one B record
                         ' needs VersioneMultiaziendale to return True, otherwise the result is

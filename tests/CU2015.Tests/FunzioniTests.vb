@@ -51,12 +51,14 @@ Public Class FunzioniTests
         Assert.Equal("", ComuneNascitaDaCodiceFiscale("RSSMRA85T10Z999S"))
     End Sub
 
-    ' Provincia e codice catastale dal nome del comune, senza badare alle maiuscole come Jet
+    ' Provincia e codice catastale dal nome del comune, senza badare alle maiuscole come Jet; nel
+    ' testo della query ogni apostrofo è raddoppiato, anche l'ultimo
     <Fact>
     Public Sub ProvinciaECodiceDalNomeDelComune()
         DatabaseDiProva.NuovoDatabase()
         Assert.Equal("TO", ProvinciaDaComune("Torino"))
         Assert.Equal("L219", CodiceComuneDaComune("Torino"))
+        Assert.Equal("CANTU'' E FORLI''", FmtSQLPar("CANTU' E FORLI'"))
     End Sub
 
 End Class
