@@ -250,7 +250,7 @@ Partial Public Class frmCU
             udDB806006.Value = 0
             txtDB806A07.Value = 0
             chkDB806B07.Checked = False
-            chkDB806008.Checked = CBool(DB806008)
+            chkDB806008.Checked = False
             cmbDB807001.SelectedIndex = -1
             txtDB807004.Text = ""
             udDB807005.Value = 0
