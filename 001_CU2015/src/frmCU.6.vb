@@ -100,17 +100,6 @@ Partial Public Class frmCU
                 End If
             End If
 
-            If Trim(txtNOME.Text) = "" Then
-                If MsgBox("Campo 3 - Nome obbligatorio. Continuare?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2, "Controllo") = MsgBoxResult.No Then
-                    Me.tabCertificazione.TabPages("tabPercipiente").Selected = True
-                    txtNOME.Focus()
-                    ControllaDati = False
-                    Exit Function
-                Else
-                    DatoAnomaloDettagli = True
-                End If
-            End If
-
             ' SelectedValue is compared as Object. Under VB comparison rules, Nothing also equals
             ' an empty string or a zero value, so those count as not selected too.
             If cmbSESSO.SelectedValue = Nothing Then
@@ -149,7 +138,7 @@ Partial Public Class frmCU
             If Trim(txtPRNASCITA.Text) = "" Then
                 If MsgBox("Campo 7 - Provincia di nascita obbligatorio. Continuare?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2, "Controllo") = MsgBoxResult.No Then
                     Me.tabCertificazione.TabPages("tabPercipiente").Selected = True
-                    txtCOMUNENASCITA.Focus()
+                    txtPRNASCITA.Focus()
                     ControllaDati = False
                     Exit Function
                 Else
@@ -163,8 +152,8 @@ Partial Public Class frmCU
         'Quadro C
         Dim ImportoQudadroDR As Decimal
         If txtDB001011.Value <> 0 Then
-            If Not cmbCATECORIEPARTICOLARI.SelectedValue <> "Z" Then
-                If Not cmbCATECORIEPARTICOLARI.SelectedValue <> "Z1" Then
+            If cmbCATECORIEPARTICOLARI.SelectedValue <> "Z" Then
+                If cmbCATECORIEPARTICOLARI.SelectedValue <> "Z1" Then
                     If Trim(txtCOMUNE2014.Text) = "" Then
                         If MsgBox("Campo 20 - Comune obbligatorio. Continuare?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2, "Controllo") = MsgBoxResult.No Then
                             Me.tabCertificazione.TabPages("tabPercipiente").Selected = True
@@ -466,10 +455,10 @@ Partial Public Class frmCU
                 End If
             End If
 
-            ' The four caps below apply only while box 191 is ticked and txtDB001011 is positive.
+            ' The four caps below apply only while box 191 is ticked and txtDB001101 is positive.
             ' Their common base is fields 1 + 3 + 4 + 5. For example, 20000 + 0 + 1000 + 0 gives a
             ' ceiling of 21000 for fields 11, 12, 19 and for 16 + 17.
-            If chkDB001191.Checked = True And txtDB001011.Value > 0 Then
+            If chkDB001191.Checked = True And txtDB001101.Value > 0 Then
                 If txtDB001011.Value > txtDB001001.Value + txtDB001003.Value + txtDB001004.Value + txtDB001005.Value Then
                     If MsgBox("Il campo 11 non può essere superiore alla somma del campo 1 + campo 3 + campo 4 + campo 5 se è barrata la casella 191 e il campo 101 è maggiore di 0. Continuare?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2, "Controllo") = MsgBoxResult.No Then
                         Me.tabCertificazione.TabPages("tabG").Selected = True
@@ -483,7 +472,7 @@ Partial Public Class frmCU
                 End If
             End If
 
-            If chkDB001191.Checked = True And txtDB001011.Value > 0 Then
+            If chkDB001191.Checked = True And txtDB001101.Value > 0 Then
                 If txtDB001012.Value > txtDB001001.Value + txtDB001003.Value + txtDB001004.Value + txtDB001005.Value Then
                     If MsgBox("Il campo 12 non può essere superiore alla somma del campo 1 + campo 3 + campo 4 + campo 5 se è barrata la casella 191 e il campo 101 è maggiore di 0. Continuare?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2, "Controllo") = MsgBoxResult.No Then
                         Me.tabCertificazione.TabPages("tabG").Selected = True
@@ -497,7 +486,7 @@ Partial Public Class frmCU
                 End If
             End If
 
-            If chkDB001191.Checked = True And txtDB001011.Value > 0 Then
+            If chkDB001191.Checked = True And txtDB001101.Value > 0 Then
                 If txtDB001016.Value + txtDB001017.Value > txtDB001001.Value + txtDB001003.Value + txtDB001004.Value + txtDB001005.Value Then
                     If MsgBox("La somma del campo 16 e 17 non può essere superiore alla somma del campo 1 + campo 3 + campo 4 + campo 5 se è barrata la casella 191 e il campo 101 è maggiore di 0. Continuare?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2, "Controllo") = MsgBoxResult.No Then
                         Me.tabCertificazione.TabPages("tabG").Selected = True
@@ -511,7 +500,7 @@ Partial Public Class frmCU
                 End If
             End If
 
-            If chkDB001191.Checked = True And txtDB001011.Value > 0 Then
+            If chkDB001191.Checked = True And txtDB001101.Value > 0 Then
                 If txtDB001019.Value > txtDB001001.Value + txtDB001003.Value + txtDB001004.Value + txtDB001005.Value Then
                     If MsgBox("Il campo 19 non può essere superiore alla somma del campo 1 + campo 3 + campo 4 + campo 5 se è barrata la casella 191 e il campo 101 è maggiore di 0. Continuare?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2, "Controllo") = MsgBoxResult.No Then
                         Me.tabCertificazione.TabPages("tabG").Selected = True
@@ -644,7 +633,7 @@ Partial Public Class frmCU
                 If MsgBox("Il campo 58 non può essere superiore alla somma del campo 54 più il campo 55. Continuare?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2, "Controllo") = MsgBoxResult.No Then
                     Me.tabCertificazione.TabPages("tabG").Selected = True
                     UiTabG.TabPages("UiTabPage2").Selected = True
-                    txtDB001056.Focus()
+                    txtDB001058.Focus()
                     ControllaDati = False
                     Exit Function
                 Else
@@ -956,7 +945,7 @@ Partial Public Class frmCU
 
             If cmbDB001141.SelectedValue = Nothing Then
 
-                If txtDB001142.Value + txtDB001143.Value + txtDB001144.Value + txtDB001146.Value + txtDB001147.Value + txtDB001148.Value + txtDB001149.Value + txtDB001150.Value + txtDB001151.Value + txtDB001152.Value + txtDB001150.Value <> 0 Then
+                If txtDB001142.Value + txtDB001143.Value + txtDB001144.Value + txtDB001146.Value + txtDB001147.Value + txtDB001148.Value + txtDB001149.Value + txtDB001150.Value + txtDB001151.Value + txtDB001152.Value + txtDB001153.Value <> 0 Then
                     If MsgBox("Il campo 141 è obbligatorio se è presente almeno un campo da 142 a 153. Continuare?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2, "Controllo") = MsgBoxResult.No Then
                         Me.tabCertificazione.TabPages("tabG").Selected = True
                         UiTabG.TabPages("UiTabPage4").Selected = True
@@ -1050,7 +1039,7 @@ Partial Public Class frmCU
                 If MsgBox("Il campo 150 non può essere maggiore di 19. Continuare?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2, "Controllo") = MsgBoxResult.No Then
                     Me.tabCertificazione.TabPages("tabG").Selected = True
                     UiTabG.TabPages("UiTabPage4").Selected = True
-                    txtDB001147.Focus()
+                    txtDB001150.Focus()
                     ControllaDati = False
                     Exit Function
                 Else
@@ -1088,7 +1077,7 @@ Partial Public Class frmCU
                 If MsgBox("Il campo 172 non può essere maggiore del campo 171. Continuare?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2, "Controllo") = MsgBoxResult.No Then
                     Me.tabCertificazione.TabPages("tabG").Selected = True
                     UiTabG.TabPages("UiTabPage4").Selected = True
-                    txtDB001153.Focus()
+                    txtDB001172.Focus()
                     ControllaDati = False
                     Exit Function
                 Else
@@ -1274,7 +1263,7 @@ Partial Public Class frmCU
                 If MsgBox("Il campo 303 deve essere uguale al campo 310. Continuare?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2, "Controllo") = MsgBoxResult.No Then
                     Me.tabCertificazione.TabPages("tabG").Selected = True
                     UiTabG.TabPages("UiTabPage6").Selected = True
-                    txtDB001302.Focus()
+                    txtDB001303.Focus()
                     ControllaDati = False
                     Exit Function
                 Else
@@ -1322,9 +1311,9 @@ Partial Public Class frmCU
                 End If
             End If
 
-            ' The spouse checks run only while chkDB801001 is ticked. The spouse tax code is then
-            ' required and must pass CheckCodFiscale, and the number of months must be between 1
-            ' and 12.
+            ' Apart from the check for a missing tick, the spouse checks run only while chkDB801001
+            ' is ticked. The spouse tax code is then required and must pass CheckCodFiscale, and the
+            ' number of months must be between 1 and 12.
             If chkDB801001.Checked Then
                 If Trim(txtDB801004.Text) = "" Then
                     If MsgBox("Il campo Codice fiscale coniuge obbligatorio.. Continuare?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2, "Controllo") = MsgBoxResult.No Then
@@ -1363,22 +1352,22 @@ Partial Public Class frmCU
                     Else
                         DatoAnomaloDettagli = True
                     End If
-                Else
-                    If Trim(txtDB801004.Text) <> "" Then
-                        If Not chkDB801001.Checked Then
-                            If MsgBox("In presenza del Codice fiscale del coniuge è obbligatorio spuntare il campo coniuge. Continuare?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2, "Controllo") = MsgBoxResult.No Then
-                                Me.tabCertificazione.TabPages("tabG").Selected = True
-                                UiTabG.TabPages("UiTabPage7").Selected = True
-                                chkDB801001.Focus()
-                                ControllaDati = False
-                                Exit Function
-                            Else
-                                DatoAnomaloDettagli = True
-                            End If
+                End If
+
+            Else
+                If Trim(txtDB801004.Text) <> "" Then
+                    If Not chkDB801001.Checked Then
+                        If MsgBox("In presenza del Codice fiscale del coniuge è obbligatorio spuntare il campo coniuge. Continuare?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2, "Controllo") = MsgBoxResult.No Then
+                            Me.tabCertificazione.TabPages("tabG").Selected = True
+                            UiTabG.TabPages("UiTabPage7").Selected = True
+                            chkDB801001.Focus()
+                            ControllaDati = False
+                            Exit Function
+                        Else
+                            DatoAnomaloDettagli = True
                         End If
                     End If
                 End If
-
             End If
 
             ' These five variables alias the controls of one dependant row so one set of checks
@@ -1677,7 +1666,7 @@ Partial Public Class frmCU
                 End If
             End If
 
-            ' Field 12 must be zero unless field 1 is "N".
+            ' Fields 12, 13, 15 and 16 must be zero unless field 1 is "N".
             If cmbAU001001.SelectedValue <> "N" Then
 
                 If txtAU001012.Value <> 0 Then
@@ -1691,39 +1680,39 @@ Partial Public Class frmCU
                     End If
                 End If
 
-            End If
-
-            If txtAU001013.Value <> 0 Then
-                If MsgBox("Se il campo 1 assume il valore diverso da 'N' il campo 13 deve essere 0 del quadro lavoratore autonomo.. Continuare?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2, "Controllo") = MsgBoxResult.No Then
-                    Me.tabCertificazione.TabPages("tabH").Selected = True
-                    txtAU001013.Focus()
-                    ControllaDati = False
-                    Exit Function
-                Else
-                    DatoAnomaloDettagli = True
+                If txtAU001013.Value <> 0 Then
+                    If MsgBox("Se il campo 1 assume il valore diverso da 'N' il campo 13 deve essere 0 del quadro lavoratore autonomo.. Continuare?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2, "Controllo") = MsgBoxResult.No Then
+                        Me.tabCertificazione.TabPages("tabH").Selected = True
+                        txtAU001013.Focus()
+                        ControllaDati = False
+                        Exit Function
+                    Else
+                        DatoAnomaloDettagli = True
+                    End If
                 End If
-            End If
 
-            If txtAU001015.Value <> 0 Then
-                If MsgBox("Se il campo 1 assume il valore diverso da 'N' il campo 15 deve essere 0 del quadro lavoratore autonomo.. Continuare?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2, "Controllo") = MsgBoxResult.No Then
-                    Me.tabCertificazione.TabPages("tabH").Selected = True
-                    txtAU001015.Focus()
-                    ControllaDati = False
-                    Exit Function
-                Else
-                    DatoAnomaloDettagli = True
+                If txtAU001015.Value <> 0 Then
+                    If MsgBox("Se il campo 1 assume il valore diverso da 'N' il campo 15 deve essere 0 del quadro lavoratore autonomo.. Continuare?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2, "Controllo") = MsgBoxResult.No Then
+                        Me.tabCertificazione.TabPages("tabH").Selected = True
+                        txtAU001015.Focus()
+                        ControllaDati = False
+                        Exit Function
+                    Else
+                        DatoAnomaloDettagli = True
+                    End If
                 End If
-            End If
 
-            If txtAU001016.Value <> 0 Then
-                If MsgBox("Se il campo 1 assume il valore diverso da 'N' il campo 16 deve essere 0 del quadro lavoratore autonomo.. Continuare?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2, "Controllo") = MsgBoxResult.No Then
-                    Me.tabCertificazione.TabPages("tabH").Selected = True
-                    txtAU001016.Focus()
-                    ControllaDati = False
-                    Exit Function
-                Else
-                    DatoAnomaloDettagli = True
+                If txtAU001016.Value <> 0 Then
+                    If MsgBox("Se il campo 1 assume il valore diverso da 'N' il campo 16 deve essere 0 del quadro lavoratore autonomo.. Continuare?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2, "Controllo") = MsgBoxResult.No Then
+                        Me.tabCertificazione.TabPages("tabH").Selected = True
+                        txtAU001016.Focus()
+                        ControllaDati = False
+                        Exit Function
+                    Else
+                        DatoAnomaloDettagli = True
+                    End If
                 End If
+
             End If
 
 
@@ -1743,7 +1732,7 @@ Partial Public Class frmCU
             If txtAU001017.Value > txtAU001015.Value + txtAU001016.Value Then
                 If MsgBox("Il campo 17 non puù essere superiore alla somma del campo 15 più il campo 16 del quadro lavoratore autonomo. Continuare?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2, "Controllo") = MsgBoxResult.No Then
                     Me.tabCertificazione.TabPages("tabH").Selected = True
-                    txtAU001014.Focus()
+                    txtAU001017.Focus()
                     ControllaDati = False
                     Exit Function
                 Else
