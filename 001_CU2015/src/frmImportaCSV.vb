@@ -660,10 +660,6 @@ gest_err:
 
             End If
 
-            ' This check applies to every row whatever AU001001 holds, so a zero AU001004 is
-            ' always an anomaly.
-            If CDec(AU001004) = 0 Then bErrore = True
-
             ' Compared as Decimal so that two-decimal amounts subtract exactly. In Double, 0.1 +
             ' 0.2 is not 0.3, and a correct row could be flagged. Example: with AU001004 = 1000,
             ' AU001005 = 200 and AU001007 = 100, AU001008 must be exactly 700.
