@@ -121,7 +121,7 @@ Partial Public Class frmImportaFile
                                             If Trim(BDato(28)) = "" Then
                                                 BDato(28) = "1"
                                             End If
-                                            If IsNumeric(BDato(28)) Then
+                                            If Not IsNumeric(BDato(28)) Then
                                                 BDato(28) = "1"
                                             End If
 
@@ -295,6 +295,7 @@ Partial Public Class frmImportaFile
                                                 'scrivo eventuali dati certificatore 
                                                 If CT = True Then
                                                     ScriviCT(IDcom, CodAnaAzienda, Rigaz)
+                                                    CT = False
                                                     For i = 1 To UBound(Rigaz)
                                                         Rigaz(i) = Nothing
                                                     Next
