@@ -8,7 +8,7 @@ Partial Public Class frmImportaFile
 
     ''' <summary>
     ''' Creates or updates the H row keyed by ID, PROGRESSIVO and MODULO from tagged strings, then
-    ''' flags the D row and adds one to its H module count.
+    ''' flags the D row and adds one to its H module count when the H row is new.
     ''' </summary>
     Private Sub ScriviH(ByVal ID As Long, ByVal shProgressivo As Long, ByVal shModulo As Long, ByVal CodiceAz As String, _
                                ByVal CFPercipiente As String, ByVal ParamArray Dato() As String)
@@ -17,6 +17,7 @@ Partial Public Class frmImportaFile
         Dim rsD As ADODB.Recordset
         Dim i As Integer
         Dim wIndice As Integer
+        Dim blnNuovo As Boolean
 
         ' Cursor type 1 and lock type 2 are keyset and pessimistic in ADODB, so the row can be
         ' edited and saved through this recordset.
@@ -32,6 +33,7 @@ Partial Public Class frmImportaFile
         ' are not left null; an existing row keeps its values for those codes.
         If RegCertUnica.EOF Then
 
+            blnNuovo = True
             RegCertUnica.AddNew()
             RegCertUnica("ID").Value = ID
             RegCertUnica("PROGRESSIVO").Value = shProgressivo
@@ -198,12 +200,12 @@ Partial Public Class frmImportaFile
         RegCertUnica.Close()
         rsD = New ADODB.Recordset
 
-        ' If no D row exists nothing is flagged and no error is raised. NMODULIH goes up on every
-        ' call, even when the H row already existed.
+        ' If no D row exists nothing is flagged and no error is raised. NMODULIH goes up only
+        ' when the H row was created by this call.
         rsD.Open("SELECT * FROM D WHERE ID=" & ID & " AND PROGRESSIVO=" & shProgressivo & "", Base, 1, 2)
         If Not rsD.EOF Then
             rsD("QUADROH").Value = True
-            rsD("NMODULIH").Value += 1
+            If blnNuovo Then rsD("NMODULIH").Value += 1
             rsD.Update()
         End If
         rsD.Close()

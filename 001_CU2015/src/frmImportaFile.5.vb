@@ -7,8 +7,8 @@ Partial Public Class frmImportaFile
     ''' Writes one section G module for the record given by ID and sgProgressivo. It finds or
     ''' creates the matching rows in G1 and G2, keyed by ID, PROGRESSIVO and MODULO, then applies
     ''' each coded entry of Dato to them. Afterwards it marks section G in table D and adds one to
-    ''' its module count. Dato must hold at least 76 elements, because entries 1 to 75 are read and
-    ''' entry 0 is never examined.
+    ''' its module count when the module is new. Dato must hold at least 76 elements, because
+    ''' entries 1 to 75 are read and entry 0 is never examined.
     ''' </summary>
     Private Sub ScriviG(ID As Long, sgProgressivo As Long, sgModulo As Long, CodiceAz As String, CFPercipiente As String, ParamArray Dato() As String)
         'il dato è sotto la forma XXXXXÏVVVVVVVVVVVVVVVV dove alle X c'è il nome del campo da valorizzare e VVV VVV.. indica il valore numerico/stringa 
@@ -21,6 +21,7 @@ Partial Public Class frmImportaFile
         Dim Db2 As ADODB.Recordset
         Dim i As Integer
         Dim j As Integer
+        Dim blnNuovo As Boolean
 
         ' Both G tables are opened with keyset cursors and pessimistic locking, so AddNew and
         ' in-place edits are allowed and the edited rows are locked until Update. If more than one
@@ -44,6 +45,7 @@ Partial Public Class frmImportaFile
         ' value here, so a new row never depends on column defaults for fields the file leaves
         ' out. A field added to the Select must be added here as well.
         If Db.EOF Then
+            blnNuovo = True
             Db.AddNew()
             Db.Fields("ID").Value = ID
             Db.Fields("PROGRESSIVO").Value = sgProgressivo
@@ -690,9 +692,9 @@ Partial Public Class frmImportaFile
         ' stay saved.
         If Db2.EOF = False Then
             Db2.Fields("QUADROG").Value = True
-            ' The count rises by one on every call. Writing the same MODULO twice counts it twice;
-            ' for example, NMODULIG 2 becomes 3.
-            Db2.Fields("NMODULIG").Value = Db2.Fields("NMODULIG").Value + 1
+            ' The count rises by one only when the G1 row was created by this call, so the
+            ' several G records of one module count it once.
+            If blnNuovo Then Db2.Fields("NMODULIG").Value = Db2.Fields("NMODULIG").Value + 1
             Db2.Update()
         End If
         Db2.Close()

@@ -75,7 +75,7 @@ Public Class TelematicoTests
 
     ' Nessun modello spuntato: lo si dice e non si scrive nulla. Poi: un valore oltre 16 caratteri
     ' prosegue in campi dello stesso codice che iniziano con "+"; oltre 75 campi il modulo va in un
-    ' altro record G con la stessa testa; i campi vuoti e a zero restano fuori.
+    ' altro record G con la stessa testa; i campi vuoti e a zero restano fuori. Riletto, è un modulo.
     <Fact>
     Public Sub CampiLunghiEModuloOltre75Campi()
         DatabaseDiProva.NuovoDatabase()
@@ -111,8 +111,8 @@ Public Class TelematicoTests
             F.Dispose()
         End Try
 
-        Dim Record As String() = File.ReadAllLines(Directory.GetFiles(Cartella).Single())
-        Directory.Delete(Cartella, True)
+        Dim Nome As String = Directory.GetFiles(Cartella).Single()
+        Dim Record As String() = File.ReadAllLines(Nome)
         Assert.All(Record, Sub(R) Assert.Equal(1898, R.Length))
         Assert.All(Record, Sub(R) Assert.Equal("A"c, R(1897)))
         Assert.Equal("ABDGGZ", String.Concat(Record.Select(Function(R) R(0))))
@@ -127,6 +127,14 @@ Public Class TelematicoTests
         Assert.Equal(75, Campi(Record(3)).Count)
         Dim CampiG = Campi(Record(3)).Concat(Campi(Record(4))).ToList()
         Assert.Equal(Importi.Select(Function(I) I.Key & I.Value.ToString("0.00").PadLeft(16)), CampiG)
+
+        ' Riletto, il modulo G in due record conta uno
+        DatabaseDiProva.NuovoDatabase()
+        Importa(Nome)
+        Directory.Delete(Cartella, True)
+        Rs.Open("SELECT NMODULIG FROM D", basModulo.Base, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockReadOnly)
+        Assert.Equal(1, CInt(Rs.Fields("NMODULIG").Value))
+        Rs.Close()
     End Sub
 
     ''' <summary>Scrive una riga con un Recordset (come fa il programma) e la tiene per il confronto; restituisce l'ID.</summary>
