@@ -590,9 +590,9 @@ Partial Public Class frmInvioTelematico
             ' Two more records are added for each estimated file before the final division: 62 + 3
             ' * 2 = 68.
             Numrec = (TotInvii * 2) + Numrec
-            ' Adding 0.5 makes CLng round a fractional quotient up: 68 / 20 = 3.4, plus 0.5 is
-            ' 3.9, which gives 4 files.
-            TotInvii = CLng((Numrec / LimiteRecordXFile) + 0.5)   '94 / 20 = 4,7 
+            ' Math.Ceiling rounds a fractional quotient up: 68 / 20 = 3.4 gives 4 files, while an
+            ' exact quotient such as 60 / 20 = 3 stays 3.
+            TotInvii = CLng(Math.Ceiling(Numrec / LimiteRecordXFile))   '94 / 20 = 4,7 
             ProgrInvio = 1
         Else
             ' Zero files means no split, and ProgrInvio stays 0. A split starts ProgrInvio at 1.
