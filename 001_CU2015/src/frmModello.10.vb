@@ -23,10 +23,10 @@ Partial Public Class frmModello
         Dim Tributo As String
         Dim TipoTributo As String
 
-        ' CDate reads these strings with the current culture, so the period bounds assume
-        ' day-first date order. Both bounds are inclusive in the queries below.
-        Inizio = CDate("01/01/2014")
-        Fine = CDate("31/12/2014")
+        ' The period bounds are built from year, month and day, whatever the current culture.
+        ' Both bounds are inclusive in the queries below.
+        Inizio = New Date(2014, 1, 1)
+        Fine = New Date(2014, 12, 31)
         tabModello.TabPages(2).Selected = True
         Me.Refresh()
 
@@ -431,21 +431,21 @@ Partial Public Class frmModello
 
             End If
 
-            If Trim(Dato(11)) = "" Then
+            If Trim(Riga(11)) = "" Then
 
-                Dato(12) = ""
-                Dato(13) = ""
+                Riga(12) = ""
+                Riga(13) = ""
 
                 If Mid(Trim(TipoTributo), 1, 2) = "N" Then Sconta = True
 
             End If
 
-            If Trim(Dato(14)) = "" Then
+            If Trim(Riga(14)) = "" Then
 
-                Dato(15) = ""
-                Dato(16) = ""
+                Riga(15) = ""
+                Riga(16) = ""
 
-                If AU001001 = "N" Then Sconta = True
+                If Mid(Trim(TipoTributo), 1, 2) = "N" Then Sconta = True
 
             End If
 
@@ -458,7 +458,6 @@ Partial Public Class frmModello
                 Sconta = True
             End If
 
-            Riga(11) = "" : Riga(12) = "" : Riga(13) = ""
 
 
             Dim ImportoRitenutaAppoggio As String

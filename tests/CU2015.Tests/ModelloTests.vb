@@ -249,7 +249,8 @@ Public Class ModelloTests
     End Sub
 
     ' Il quadro H dai movimenti delle ritenute della contabilità (stubs/Abaco/Abaco.sql): un
-    ' percipiente per codice tributo, nascita dal codice fiscale, compensi sommati
+    ' percipiente per codice tributo, nascita dal codice fiscale, domicilio dall'anagrafica,
+    ' compensi sommati
     <Fact>
     Public Sub QuadroHDallaContabilita()
         Dim Abaco As String = Path.Combine(Path.GetTempPath(), "Abaco-" & Guid.NewGuid().ToString("N") & ".mdb")
@@ -277,6 +278,7 @@ Public Class ModelloTests
         End Try
         Dim D As DataRow = Assert.Single(Modello.dsD.Tables("D").Rows.Cast(Of DataRow))
         Assert.Equal({"BNCLRA90A41H501F", "F", "01/01/1990", "ROMA"}, {D("CF"), D("SESSO"), D("DATANASCITA"), D("COMUNENASCITA")})
+        Assert.Equal({"TORINO", "TO", "L219"}, {D("COMUNE2014"), D("PR2014"), D("CODICECOMUNE2014")})
         Dim H As DataRow = Assert.Single(Modello.dsH.Tables("H").Rows.Cast(Of DataRow))
         Assert.Equal("A", H("AU001001"))
         Assert.Equal(1500D, CDec(H("AU001004")))
