@@ -112,7 +112,7 @@ Partial Public Class frmModello
                         Exit Sub
                     End If
 
-                    Error 0
+                    On Error GoTo gestioneErrori
 
                     RiempiDati(Me.rptcD)
                     Dim frm As New frmCU
