@@ -249,6 +249,9 @@ Errore:
             CreaRecordH(mrhProgressivo, mrhModulo)
         End If
 
+        ' The filtered view keeps an index on the table until it is disposed.
+        CType(bsH.List, DataView).Dispose()
+
         Exit Sub
 Errore:
         If GestioneERRORE(Err.Number, Err.Description, Me.Text & " - ModificaRecordH", False) = "N" Then Resume Next

@@ -176,6 +176,8 @@ Partial Public Class frmModello
             CreaRecordG1(mrg1Progressivo, mrg1Modulo)
 
         End If
+        ' The filtered view keeps an index on the table until it is disposed.
+        CType(bsOSL.List, DataView).Dispose()
 
         ' This stops the normal path from falling through into the error handler.
         Exit Sub

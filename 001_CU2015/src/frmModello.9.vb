@@ -193,6 +193,8 @@ Partial Public Class frmModello
             ' No row matches this key, so the record is built by CreaRecordG2 rather than edited.
             CreaRecordG2(mrg2Progressivo, mrg2Modulo)
         End If
+        ' The filtered view keeps an index on the table until it is disposed.
+        CType(elencino.List, DataView).Dispose()
         Exit Sub
 errItem:
         ' Any answer other than "N" resumes at the statement after the failing one. A failed
@@ -229,6 +231,7 @@ errItem:
                 lblNH.Text = CInt(lblNH.Text) - 1
             End If
         Next
+        CType(elencino.List, DataView).Dispose()
         Exit Sub
 errItem:
         If GestioneERRORE(Err.Number, Err.Description, Me.Text & " - EliminaRecordH") <> "N" Then Resume Next
@@ -256,6 +259,7 @@ errItem:
                 lblNG.Text = CInt(lblNG.Text) - 1
             End If
         Next
+        CType(elencino.List, DataView).Dispose()
         Exit Sub
 errItem:
         If GestioneERRORE(Err.Number, Err.Description, Me.Text & " - EliminaRecordG1") <> "N" Then Resume Next
@@ -281,6 +285,7 @@ errItem:
                 record.EndEdit()
             End If
         Next
+        CType(elencino.List, DataView).Dispose()
         Exit Sub
 errItem:
         If GestioneERRORE(Err.Number, Err.Description, Me.Text & " - EliminaRecordG2") <> "N" Then Resume Next
