@@ -38,7 +38,9 @@ Public Class frmRicercaCU
             rptcD.SetDataBinding(dsDs, "D")
             ' With at least one row, the current row starts on the first one.
             If rptcD.RowCount > 0 Then rptcD.Row = 0
+            If recAnd.State <> ADODB.ObjectStateEnum.adStateClosed Then recAnd.Close()
         End If
+        recD.Close()
         Cursor.Current = Cursors.Default
         Me.Enabled = True
     End Sub

@@ -41,6 +41,12 @@ Namespace ADODB
             End Using
         End Sub
 
+        Public ReadOnly Property State As ObjectStateEnum
+            Get
+                Return If(Sqlite Is Nothing, ObjectStateEnum.adStateClosed, ObjectStateEnum.adStateOpen)
+            End Get
+        End Property
+
         Public Sub Close()
             If Sqlite Is Nothing Then Exit Sub
             Sqlite.Close()

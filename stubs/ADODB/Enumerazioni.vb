@@ -23,4 +23,9 @@ Namespace ADODB
     Public Enum ParameterDirectionEnum
         adParamInput = 1
     End Enum
+
+    Public Enum ObjectStateEnum
+        adStateClosed = 0
+        adStateOpen = 1
+    End Enum
 End Namespace

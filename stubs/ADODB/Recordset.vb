@@ -126,6 +126,12 @@ Namespace ADODB
             End Set
         End Property
 
+        Public ReadOnly Property State As ObjectStateEnum
+            Get
+                Return If(Aperto, ObjectStateEnum.adStateOpen, ObjectStateEnum.adStateClosed)
+            End Get
+        End Property
+
         Public ReadOnly Property EOF As Boolean
             Get
                 Chiuso()
