@@ -146,6 +146,8 @@ Public Class clsStampaModello
                 ' field and is only assigned here.
                 If Progressivo <> 0 Then
                     FiltroSingoloprogessivo = " AND PROGRESSIVO=" & Progressivo & " "
+                Else
+                    FiltroSingoloprogessivo = ""
                 End If
 
                 Cursor.Current = Cursors.WaitCursor
@@ -365,8 +367,8 @@ Public Class clsStampaModello
                     ADORecordset.Close()
                     ADORecordset = Nothing
 
-                    ' The employee CF boxes are cleared once before the loop, not for each
-                    ' employee. Each employee's CF only overwrites the first Len(CF) positions.
+                    ' The employee CF boxes are cleared before the loop and again for each
+                    ' employee, so a shorter CF leaves no characters from the previous one.
                     For I = 1 To 16 Step 1
                         CFSPEZZATO(I) = ""
                     Next
@@ -415,6 +417,9 @@ Public Class clsStampaModello
                         FRONTESPIZIO3(11) = CODICESEDE
 
                         FRONTESPIZIO3(12) = ADORecordset.Fields("CF").Value
+                        For I = 1 To 16 Step 1
+                            CFSPEZZATO(I) = ""
+                        Next
                         If Len(ADORecordset.Fields("CF").Value) > 0 Then
                             For I = 1 To Len(ADORecordset.Fields("CF").Value) Step 1
                                 CFSPEZZATO(I) = Mid(ADORecordset.Fields("CF").Value, I, 1)
@@ -877,13 +882,17 @@ Public Class clsStampaModello
                 End If
             End If
 
-            ' The shared connection is closed and released after every run. This skips it when an
-            ' exception jumps to the Catch.
+            ' The shared connection is closed and released after every run. The Catch does the
+            ' same when an exception jumps there.
             BasCostanti.Base.Close()
             BasCostanti.Base = Nothing
             Cursor.Current = Cursors.Default
         Catch ex As Exception
             MsgBox(ex.Message)
+            If BasCostanti.Base IsNot Nothing AndAlso (BasCostanti.Base.State And ObjectStateEnum.adStateOpen) <> 0 Then
+                BasCostanti.Base.Close()
+            End If
+            BasCostanti.Base = Nothing
             Cursor.Current = Cursors.Default
         End Try
         ' Returns False only when a template file is missing. Errors caught above are shown to the
@@ -963,6 +972,7 @@ Public Class clsStampaModello
             ' not closed when the list is empty or the merge fails.
             FrmL.Close()
             FrmL.Dispose()
+            FrmL = New frmLista
             frmProg.Close()
             frmProg.Dispose()
             If StampaSingola = False Then
@@ -1494,7 +1504,7 @@ Public Class clsStampaModello
         FogliodiStampa.ShowTextAt(150, 806, FormattaADestra(Dato(184), 13, 2))
         FogliodiStampa.ShowTextAt(252, 806, FormattaADestra(Dato(186), 13, 2))
         If Dato(166) <> "X" Then
-            If Dato(191) = True Then
+            If Len(Dato(166)) > 0 AndAlso Dato(166) = True Then
                 FogliodiStampa.ShowTextAt(503, 722, "X")
             End If
         Else
