@@ -1,5 +1,5 @@
 ' Stand-in del server delle licenze del produttore (il servizio SOAP delle attivazioni che
-' 003_RegistrazioneCU2015WebServiceSer chiama): ascolta su 127.0.0.1 e rifiuta sempre,
+' RegistrazioneCU2015WebServiceSer chiama): ascolta su 127.0.0.1 e rifiuta sempre,
 ' rispondendo a ogni operazione con un risultato vuoto (nessun numero di licenza).
 ' Uso: mono ServerLicenze.exe [porta]   (porta predefinita 50715, quella del client)
 Imports System.IO
