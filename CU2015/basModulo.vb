@@ -634,13 +634,19 @@ errreturn:
         Dim OK As Boolean
 
         OK = False
-        ' With Minore True, any component of V lower than the same component of N returns True.
-        ' Each component is tested separately, so (1,2,3) against (1,2,4) gives True, and so does
-        ' (2,0,5) against (1,3,0).
+        ' With Minore True, True only when V is lower than N in major, minor, revision order:
+        ' (1,2,3) against (1,2,4) gives True, (2,0,5) against (1,3,0) gives False.
         If Minore = True Then
             If MajV < MajN Then GoTo VSDA
-            If MinV < MinN Then GoTo VSDA
-            If RevV < RevN Then GoTo VSDA
+            If MinV < MinN Then
+                If MajV <= MajN Then GoTo VSDA
+            End If
+
+            If RevV < RevN Then
+                If MajV <= MajN Then
+                    If MinV <= MinN Then GoTo VSDA
+                End If
+            End If
         Else
             ' Otherwise True only when N is lower than V in major, minor, revision order: (2,1,0)
             ' against (2,0,9) gives True.

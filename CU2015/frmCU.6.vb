@@ -789,7 +789,7 @@ Partial Public Class frmCU
             CampoSomma_1131 = txtDB001102.Value + txtDB001103.Value + txtDB001107.Value + txtDB001108.Value + txtDB001109.Value
 
             If CampoSomma_1131 < txtDB001101.Value Then
-                If CampoSomma_1131 <> txtDB001113.Value Or txtDB001101.Value <> txtDB001101.Value Then
+                If CampoSomma_1131 <> txtDB001113.Value And txtDB001101.Value <> txtDB001113.Value Then
                     If MsgBox("Il campo 113 deve essere uguale alla somma dei campi 102 103 107 108 109 o deve essere uguale al campo 101. Continuare?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2, "Controllo") = MsgBoxResult.No Then
                         Me.tabCertificazione.TabPages("tabG").Selected = True
                         UiTabG.TabPages("UiTabPage3").Selected = True

@@ -61,4 +61,14 @@ Public Class FunzioniTests
         Assert.Equal("CANTU'' E FORLI''", FmtSQLPar("CANTU' E FORLI'"))
     End Sub
 
+    ' Le versioni si confrontano per maggiore, poi minore, poi revisione, nei due sensi
+    <Fact>
+    Public Sub ConfrontoDelleVersioni()
+        Assert.True(ControlloVersione(1, 2, 3, 1, 2, 4, True))
+        Assert.True(ControlloVersione(1, 9, 9, 2, 0, 0, True))
+        Assert.False(ControlloVersione(2, 0, 5, 1, 3, 0, True))
+        Assert.False(ControlloVersione(1, 3, 0, 1, 2, 9, True))
+        Assert.True(ControlloVersione(2, 1, 0, 2, 0, 9, False))
+    End Sub
+
 End Class

@@ -228,6 +228,35 @@ Public Class ModelloTests
         Assert.DoesNotContain(Titoli, Function(t) t.StartsWith("Errore"))
     End Sub
 
+    ' Il campo 113 uguale alla somma dei campi 102-109 o al campo 101 va bene: il percipiente col
+    ' quadro G compilato si salva senza domande; diverso da entrambi, il programma chiede
+    <Theory>
+    <InlineData(300, 0)>
+    <InlineData(1000, 0)>
+    <InlineData(500, 1)>
+    Public Sub Campo113UgualeAllaSommaOAlCampo101(ByVal Campo113 As Decimal, ByVal Domande As Integer)
+        ApriModello("0", 0)
+        Using Scheda As New frmCU
+            Scheda.Rigo(False, False, False, 0)
+            Scheda.txtCF.Text = "BNCLRA90A41H501F"
+            Esegui(Scheda, "txtCF_LostFocus", Nothing, EventArgs.Empty)
+            Scheda.txtCOGNOME.Text = "BIANCHI"
+            Scheda.txtNOME.Text = "LAURA"
+            Scheda.chkQuadroG.Checked = True
+            Scheda.cmbDB001002.SelectedValue = 1
+            Scheda.txtDB001001.Value = 10000D
+            Scheda.txtDB001006.Value = 365D
+            Scheda.txtDB001008.Text = "01/01/2014"
+            Scheda.cmbDB001119.SelectedValue = 1
+            Scheda.txtDB001120.Value = 1D
+            Scheda.txtDB001101.Value = 1000D
+            Scheda.txtDB001102.Value = 300D
+            Scheda.txtDB001113.Value = Campo113
+            Esegui(Scheda, "cmdOK_Click", Nothing, EventArgs.Empty)
+        End Using
+        Assert.Equal(Domande, Titoli.Count)
+    End Sub
+
     ' Una certificazione di un modello ordinario salvato, col suo quadro H, si richiama in un
     ' modello sostitutivo come invio sostitutivo (TIPOINVIO "1")
     <Fact>
